@@ -1,0 +1,42 @@
+Imports System.Runtime.InteropServices
+Public Class Main
+    <STAThread()> _
+    Public Shared Sub Main()
+
+        Dim template As String = ""
+        Dim outputFile As String = ""
+        Dim quiet As Boolean = False
+
+
+        ' Index 0 is the executable path, so real arguments start at 1.
+        For i = 1 To Environment.GetCommandLineArgs().GetUpperBound(0)
+
+            Select Case Environment.GetCommandLineArgs()(i).ToLower
+                Case "--quiet"
+                    quiet = True
+                    template = Environment.GetCommandLineArgs()(i + 1)
+                    ' This counts all arguments, not the position of --quiet, so an output path is
+                    ' read only when at least three arguments follow the executable.
+                    If Environment.GetCommandLineArgs.GetUpperBound(0) > 2 Then
+                        outputFile = Environment.GetCommandLineArgs()(i + 2)
+                    End If
+            End Select
+        Next
+
+        If quiet Then
+            ' In quiet mode, a template that does not end in rrd exits without doing anything.
+            If template.EndsWith("rrd") Then
+                Dim l As New ObroVan_Console
+                l.Execute(template, outputFile)
+            End If
+
+        Else
+
+            Dim pF As New ProgressForm
+            pF.ShowDialog()
+        End If
+
+
+
+    End Sub
+End Class

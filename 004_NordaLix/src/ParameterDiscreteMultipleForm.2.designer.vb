@@ -1,0 +1,57 @@
+Partial Class ParameterDiscreteMultipleForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblParameterPrompt As System.Windows.Forms.Label
+    Friend WithEvents txtParameterValue As System.Windows.Forms.TextBox
+    Friend WithEvents bttnCancel As System.Windows.Forms.Button
+    Friend WithEvents bttnOK As System.Windows.Forms.Button
+    Friend WithEvents lstParameters As System.Windows.Forms.ListBox
+    Friend WithEvents bttnAdd As System.Windows.Forms.Button
+    Friend WithEvents bttnRemoveAll As System.Windows.Forms.Button
+    Friend WithEvents bttnRemove As System.Windows.Forms.Button
+    Friend WithEvents contextInsertVariables As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuInsertVariable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DateAndTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDateAndTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDayNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDayNumberLeadingZeroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDayOfWeekToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentHourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMinuteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMonthNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMonthNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMonthNumberLeadingZeroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentSecondToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentYearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemFunctionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComputerNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisualManufacturingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentMaintenanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMAdminDMID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomerMaintenanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCMID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCMSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomerOrderEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOCustID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOPORef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOOrdId As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EstimatingWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesEWCustID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesEWQuoteID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesEWSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrderManagementWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesOMCustID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesOMPORef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesOMOrdID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesOMSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnMaterialAuthorizationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesRMACustID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesRMANewCustOrderID As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class ParameterRangeMultipleForm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,66 @@
+Partial Class WizardForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtSaveDirectory As System.Windows.Forms.TextBox
+    Friend WithEvents bttnSaveDirectory As System.Windows.Forms.Button
+    Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents txtSaveFileName As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents tabLogging As System.Windows.Forms.TabPage
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtLogFileName As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents bttnLogDirectory As System.Windows.Forms.Button
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtLoggingDirectory As System.Windows.Forms.TextBox
+    Friend WithEvents chkEnableLogging As System.Windows.Forms.CheckBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents opViewerGoToPageButton As System.Windows.Forms.CheckBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtEmailFromAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtEmailSMTPUserName As System.Windows.Forms.TextBox
+    Friend WithEvents chkEmailSMTPAuthentication As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEmailSMTPPort As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtEmailSMTPServer As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents txtEmailSMTPPassword As System.Windows.Forms.TextBox
+    Friend WithEvents contextInsertVariables As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuInsertVariable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DateAndTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDateAndTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDayOfWeekToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDayNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentHourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMinuteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMonthNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentMonthNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentSecondToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemFunctionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComputerNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisualManufacturingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomerOrderEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOCustID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOOrdId As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmbPrintOrientation As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents AdminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentMaintenanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMAdminDMID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOPORef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesCOSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EstimatingWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesEWCustID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesEWQuoteID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesEWSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrderManagementWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class WizardForm
+    Inherits System.Windows.Forms.Form
+
+End Class
