@@ -1,4 +1,4 @@
-Imports Logicity.Common
+Imports Selroro.Common
 
 Public Class RegistrationForm
 

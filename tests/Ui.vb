@@ -1,0 +1,35 @@
+Imports System.Reflection
+
+''' <summary>
+''' Drives a form from a test: runs the steps once the form is shown, answers every message box
+''' that opens meanwhile (recording its text) and closes the form when the steps are done.
+''' </summary>
+Public Class Ui
+    Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.OK
+    Private WithEvents watcher As New Timer With {.Interval = 50}
+
+    Public Shared Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
+        Return CType(form.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Shows the form modally, runs the steps on its thread and returns when it closes.</summary>
+    Public Sub Run(ByVal form As Form, ByVal steps As Action)
+        AddHandler form.Shown, Sub() form.BeginInvoke(Sub()
+                                                           steps()
+                                                           If Not form.IsDisposed Then form.Close()
+                                                       End Sub)
+        watcher.Start()
+        form.ShowDialog()
+        watcher.Stop()
+    End Sub
+
+    Private Sub watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watcher.Tick
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If open.GetType().Name = "MessageBoxForm" AndAlso open.Visible Then
+                Messages.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open)))
+                open.DialogResult = Answer
+            End If
+        Next
+    End Sub
+End Class
