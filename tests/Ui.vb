@@ -7,6 +7,8 @@ Imports System.Reflection
 Public Class Ui
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>What the password prompt is given.</summary>
+    Public Password As String = ""
     Private WithEvents watcher As New Timer With {.Interval = 50}
 
     Public Shared Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
@@ -24,11 +26,27 @@ Public Class Ui
         watcher.Stop()
     End Sub
 
+    ''' <summary>Runs the steps on this thread while answering message boxes and password prompts.</summary>
+    Public Sub Watch(ByVal steps As Action)
+        watcher.Start()
+        steps()
+        watcher.Stop()
+    End Sub
+
+    ''' <summary>Calls a form's private event handler, for code that runs behind a gate the form's Load closes.</summary>
+    Public Shared Sub Handle(ByVal form As Object, ByVal handler As String)
+        form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {form, EventArgs.Empty})
+    End Sub
+
     Private Sub watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watcher.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If open.GetType().Name = "MessageBoxForm" AndAlso open.Visible Then
                 Messages.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open)))
                 open.DialogResult = Answer
+            ElseIf open.Text = "Password" AndAlso open.Visible Then
+                Find(Of TextBox)(open, "txtPassword").Text = Password
+                Find(Of TextBox)(open, "txtConfirm").Text = Password
+                open.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
