@@ -1,4 +1,4 @@
-Imports Logicity.Common
+Imports Selroro.Common
 
 Public Class ObroVan_Console
     Public Declare Function AllocConsole Lib "kernel32" () As Integer
@@ -40,7 +40,7 @@ Public Class ObroVan_Console
         Dim blnEmailPlaceholder As Boolean = False
         Dim bln_audit_logs As Boolean = True
 
-        If systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData") <> "" And licenseFunctions.getLicensedVersion() <> "Logicity (Free Version)" Then
+        If systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData") <> "" And licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
             bln_audit_logs = CBool(systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData"))
         End If
 
@@ -51,7 +51,7 @@ Public Class ObroVan_Console
             Dim audit_key = ""
             ' Free-version licences always get an empty replacement value.
             If replace_value <> "" Then
-                If licenseFunctions.getLicensedVersion() <> "Logicity (Free Version)" Then
+                If licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
                     audit_key = replace_value
                 End If
             End If

@@ -1,14 +1,14 @@
 Public Class ProgressForm
 
     Private iRecordNumber As Integer
-    Private ActiveActionList(0) As Logicity.Common.actionList
-    Private ActiveParameterList(0) As Logicity.Common.parameterList
-    Private ActiveSettingsList(0) As Logicity.Common.settingsList
-    Private ActiveViewerOptionList(0) As Logicity.Common.viewerOptionList
-    Private ActiveEmailOptionList(0) As Logicity.Common.emailOptionList
-    Private ActiveSaveOptionList(0) As Logicity.Common.saveOptionList
-    Private ActivePrintOptionList(0) As Logicity.Common.printOptionList
-    Private ActiveMultiDBAuthList(0) As Logicity.Common.MultiDbAuthentication
+    Private ActiveActionList(0) As Selroro.Common.actionList
+    Private ActiveParameterList(0) As Selroro.Common.parameterList
+    Private ActiveSettingsList(0) As Selroro.Common.settingsList
+    Private ActiveViewerOptionList(0) As Selroro.Common.viewerOptionList
+    Private ActiveEmailOptionList(0) As Selroro.Common.emailOptionList
+    Private ActiveSaveOptionList(0) As Selroro.Common.saveOptionList
+    Private ActivePrintOptionList(0) As Selroro.Common.printOptionList
+    Private ActiveMultiDBAuthList(0) As Selroro.Common.MultiDbAuthentication
 
     Public Function getActionList() As Array
         getActionList = ActiveActionList
@@ -29,8 +29,8 @@ Public Class ProgressForm
         'Process RRD and Normal Report Files
         Dim bSaveReport As Boolean = False
         Dim KeepExisitingData As Boolean = True
-        If Len(Logicity.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")) <> 0 And Logicity.Common.LicenseFunctions.getLicensedVersion() <> "Logicity (Free Version)" Then
-            KeepExisitingData = Logicity.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")
+        If Len(Selroro.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")) <> 0 And Selroro.Common.LicenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
+            KeepExisitingData = Selroro.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")
         End If
         If IsNothing(ActiveActionList(0)) = False Then
             lblProcessingFile.Text = "Processing current RRD file"
@@ -42,11 +42,11 @@ Public Class ProgressForm
                 If sFileName.EndsWith("rpt") = True Then
                     Me.Visible = True
                     Me.Refresh()
-                    ActiveViewerOptionList(0) = New Logicity.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
-                    ActiveEmailOptionList(0) = New Logicity.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
-                    ActiveSaveOptionList(0) = New Logicity.Common.saveOptionList("", "", "", "", True)
-                    ActivePrintOptionList(0) = New Logicity.Common.printOptionList("", "Portrait", True)
-                    ActiveActionList(iRecordNumber) = New Logicity.Common.actionList(0, sFileName, sFileName, "", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                    ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
+                    ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
+                    ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
+                    ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
+                    ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                     Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                     Me.Hide()
                     Me.Refresh()
@@ -55,11 +55,11 @@ Public Class ProgressForm
                 ElseIf sFileName.EndsWith("ert") = True Then
                     Me.Visible = True
                     Me.Refresh()
-                    ActiveViewerOptionList(0) = New Logicity.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
-                    ActiveEmailOptionList(0) = New Logicity.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
-                    ActiveSaveOptionList(0) = New Logicity.Common.saveOptionList("", "", "", "", True)
-                    ActivePrintOptionList(0) = New Logicity.Common.printOptionList("", "Portrait", True)
-                    ActiveActionList(iRecordNumber) = New Logicity.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                    ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
+                    ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
+                    ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
+                    ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
+                    ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                     Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                     Me.Hide()
                     Me.Refresh()
@@ -69,13 +69,13 @@ Public Class ProgressForm
 
                 Dim sConfirm As String = ""
                 If System.Environment.GetCommandLineArgs.GetUpperBound(0) > 1 Then
-                    If Not Logicity.Common.LicenseFunctions.getLicensedVersion = "Logicity (Free Version)" Then
+                    If Not Selroro.Common.LicenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
                         sConfirm = System.Environment.GetCommandLineArgs(2)
                     End If
                 End If
 
                 Try
-                    Logicity.Common.fileIO.readSolution(sFileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
+                    Selroro.Common.fileIO.readSolution(sFileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                 Catch ex As Exception
                     If ex.Message = "Padding is invalid and cannot be removed." Then
                         MsgBox("Invalid password.", MsgBoxStyle.Critical)
@@ -83,13 +83,13 @@ Public Class ProgressForm
                     End
                 End Try
 
-                Logicity.Common.fileIO.replaceVariables(ActiveActionList, sConfirm)
-                Logicity.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, sConfirm)
+                Selroro.Common.fileIO.replaceVariables(ActiveActionList, sConfirm)
+                Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, sConfirm)
 
             Else
                 Dim oOpenFileDialog As New OpenFileDialog
 
-                If Logicity.Common.LicenseFunctions.getLicensedVersion = "Logicity (Free Version)" Then
+                If Selroro.Common.LicenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
                     oOpenFileDialog.Filter = "RPT Files|*.rpt|RRD Files|*.rrd"
                 Else
                     oOpenFileDialog.Filter = "RPT Files|*.rpt|Encrypted RPT Files|*.ert|RRD Files|*.rrd"
@@ -102,11 +102,11 @@ Public Class ProgressForm
                     If sFileName.EndsWith("rpt") = True Then
                         Me.Visible = True
                         Me.Refresh()
-                        ActiveViewerOptionList(0) = New Logicity.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
-                        ActiveEmailOptionList(0) = New Logicity.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
-                        ActiveSaveOptionList(0) = New Logicity.Common.saveOptionList("", "", "", "", True)
-                        ActivePrintOptionList(0) = New Logicity.Common.printOptionList("", "Portrait", True)
-                        ActiveActionList(iRecordNumber) = New Logicity.Common.actionList(0, sFileName, sFileName, "Crystal Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                        ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
+                        ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
+                        ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
+                        ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
+                        ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Crystal Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                         Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                         Me.Hide()
                         Me.Refresh()
@@ -118,11 +118,11 @@ Public Class ProgressForm
 
                         Me.Visible = True
                         Me.Refresh()
-                        ActiveViewerOptionList(0) = New Logicity.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
-                        ActiveEmailOptionList(0) = New Logicity.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
-                        ActiveSaveOptionList(0) = New Logicity.Common.saveOptionList("", "", "", "", True)
-                        ActivePrintOptionList(0) = New Logicity.Common.printOptionList("", "Portrait", True)
-                        ActiveActionList(iRecordNumber) = New Logicity.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                        ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
+                        ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
+                        ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
+                        ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
+                        ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                         Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                         Me.Hide()
                         Me.Refresh()
@@ -133,15 +133,15 @@ Public Class ProgressForm
                     End If
                     If bSaveReport = False Then
                         Try
-                            Logicity.Common.fileIO.readSolution(oOpenFileDialog.FileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
+                            Selroro.Common.fileIO.readSolution(oOpenFileDialog.FileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                         Catch ex As Exception
                             If ex.Message = "Padding is invalid and cannot be removed." Then
                                 MsgBox("Invalid password.", MsgBoxStyle.Critical)
                             End If
                             End
                         End Try
-                        Logicity.Common.fileIO.replaceVariables(ActiveActionList, "")
-                        Logicity.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, "")
+                        Selroro.Common.fileIO.replaceVariables(ActiveActionList, "")
+                        Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, "")
                         lblProcessingFile.Text = "Processing file: " & System.IO.Path.GetFileName(sFileName)
                         Me.Visible = True
                     End If
@@ -180,8 +180,8 @@ Public Class ProgressForm
         ActiveSettingsList = setList
         ActiveMultiDBAuthList = authList
 
-        Logicity.Common.fileIO.replaceVariables(ActiveActionList, "")
-        Logicity.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, "")
+        Selroro.Common.fileIO.replaceVariables(ActiveActionList, "")
+        Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, "")
 
         Me.Visible = True
 
@@ -273,17 +273,17 @@ Public Class ProgressForm
 
     Public Function runReport(ByVal Action As String, ByVal worker As System.ComponentModel.BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs) As Boolean
 
-        Dim oReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = Logicity.Common.crystalReportsFunctions.getCrystalReport(ActiveActionList, ActiveParameterList, ActiveMultiDBAuthList, iRecordNumber)
+        Dim oReport As CrystalDecisions.CrystalReports.Engine.ReportDocument = Selroro.Common.crystalReportsFunctions.getCrystalReport(ActiveActionList, ActiveParameterList, ActiveMultiDBAuthList, iRecordNumber)
 
         Select Case Action
             Case "E-mail"
-                Logicity.Common.crystalReportsFunctions.emailCrystalReport(oReport, ActiveActionList, iRecordNumber)
+                Selroro.Common.crystalReportsFunctions.emailCrystalReport(oReport, ActiveActionList, iRecordNumber)
 
             Case "Save"
-                Logicity.Common.crystalReportsFunctions.saveCrystalReport(oReport, ActiveActionList, iRecordNumber)
+                Selroro.Common.crystalReportsFunctions.saveCrystalReport(oReport, ActiveActionList, iRecordNumber)
 
             Case "Print"
-                Logicity.Common.crystalReportsFunctions.printCrystalReport(oReport, ActiveActionList, iRecordNumber)
+                Selroro.Common.crystalReportsFunctions.printCrystalReport(oReport, ActiveActionList, iRecordNumber)
 
         End Select
 
