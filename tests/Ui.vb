@@ -9,7 +9,19 @@ Public Class Ui
     Public Answer As DialogResult = DialogResult.OK
     ''' <summary>What the password prompt is given.</summary>
     Public Password As String = ""
+    ''' <summary>Handlers of other windows by form type name; each returns True once it has closed its window.</summary>
+    Public ReadOnly Handlers As New Dictionary(Of String, Func(Of Form, Boolean))
     Private WithEvents watcher As New Timer With {.Interval = 50}
+
+    ''' <summary>Pumps messages until the condition holds, for at most 30 seconds.</summary>
+    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim deadline As DateTime = DateTime.Now.AddSeconds(30)
+        While Not condition() AndAlso DateTime.Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return condition()
+    End Function
 
     Public Shared Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
         Return CType(form.Controls.Find(name, True)(0), T)
@@ -47,6 +59,8 @@ Public Class Ui
                 Find(Of TextBox)(open, "txtPassword").Text = Password
                 Find(Of TextBox)(open, "txtConfirm").Text = Password
                 open.DialogResult = DialogResult.OK
+            ElseIf Handlers.ContainsKey(open.GetType().Name) AndAlso open.Visible Then
+                Handlers(open.GetType().Name)(open)
             End If
         Next
     End Sub

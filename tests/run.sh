@@ -7,6 +7,10 @@ dotnet build Selroro.sln -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 scratch=$(mktemp -d)
 export HOME=$scratch MONO_REGISTRY_PATH=$scratch/machine MONO_IOMAP=all
+export SELRORO_SPOOL=$scratch/spool SELRORO_MAIL=$scratch/mail SELRORO_SMTP_PORT=${SELRORO_SMTP_PORT:-2525}
+python3 tests/smtp_sink.py "$SELRORO_SMTP_PORT" "$SELRORO_MAIL" &
+sink=$!
+trap 'kill $sink' EXIT
 set +e
 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain -parallel none -xml "$scratch/results.xml" "$@"
 python3 - "$scratch/results.xml" <<'PY'

@@ -4,8 +4,8 @@
 Public Class AboutBox
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents lblAbout As New Label With {.Dock = DockStyle.Fill, .Padding = New Padding(12)}
-    Friend WithEvents bttnOk As New Button With {.Text = "OK", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK}
+    Friend WithEvents lblAbout As New Label With {.Name = "lblAbout", .Dock = DockStyle.Fill, .Padding = New Padding(12)}
+    Friend WithEvents bttnOk As New Button With {.Name = "bttnOk", .Text = "OK", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK}
 
     Public Sub New()
         Controls.Add(lblAbout)

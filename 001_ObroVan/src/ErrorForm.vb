@@ -4,8 +4,8 @@
 Public Class ErrorForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents lstErrors As New ListView With {.View = View.Details, .Dock = DockStyle.Fill, .FullRowSelect = True}
-    Friend WithEvents bttnClose As New Button With {.Text = "Close", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK}
+    Friend WithEvents lstErrors As New ListView With {.Name = "lstErrors", .View = View.Details, .Dock = DockStyle.Fill, .FullRowSelect = True}
+    Friend WithEvents bttnClose As New Button With {.Name = "bttnClose", .Text = "Close", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK}
 
     Public Sub New()
         lstErrors.Columns.Add("File", 300)
