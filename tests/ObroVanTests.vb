@@ -135,6 +135,30 @@ Public Class ObroVanTests
     End Sub
 
     <Fact>
+    Public Sub EncryptedReportIsDecryptedWithTheLicensedCompanysKey()
+        Dim plain As Byte() = File.ReadAllBytes(report), key As String = licenseFunctions.getLicensedCompany()
+        Dim encrypted As String = Path.Combine(folder, "Sales.ert")
+        File.WriteAllBytes(encrypted, New Security.Cryptography.RijndaelManaged().CreateEncryptor(Crypt.CreateKey(key), Crypt.CreateIV(key)).TransformFinalBlock(plain, 0, plain.Length))
+        Dim action As actionList = Sample.Action(0, encrypted, "View")
+        action.FileType = "Encrypted Report"
+        Assert.StartsWith("Sales by region", crystalReportsFunctions.getCrystalReport({action}, {Nothing}, {Nothing}, 0).GetText())
+    End Sub
+
+    <Fact>
+    Public Sub FormatFormGivesTheChosenFormatAndPages()
+        Dim chooser As New ObroVan.FormatForm, chosen As String = ""
+        chooser.setPageBounds(1, 5)
+        Call New Ui().Run(chooser, Sub()
+                                       Ui.Find(Of ComboBox)(chooser, "cmbFormat").SelectedValue = "WordForWindows"
+                                       Ui.Find(Of RadioButton)(chooser, "rbPageRangeSpecified").Checked = True
+                                       Ui.Find(Of TextBox)(chooser, "txtPageRangeFrom").Text = "2"
+                                       Ui.Find(Of Button)(chooser, "btnOK").PerformClick()
+                                   End Sub)
+        Assert.Equal(DialogResult.OK, chooser.DialogResult)
+        Assert.Equal("WordForWindows 2-5 True", chooser.getFormat() & " " & chooser.getFirstPage() & "-" & chooser.getLastPage() & " " & chooser.usePageRange())
+    End Sub
+
+    <Fact>
     Public Sub NoRecordsSuppressesTheOutputAndLogsIt()
         File.WriteAllLines(report, {"TITLE Empty"})
         Dim action As actionList = SaveAction(0, "empty.txt")

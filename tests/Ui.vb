@@ -29,13 +29,19 @@ Public Class Ui
 
     ''' <summary>Shows the form modally, runs the steps on its thread and returns when it closes.</summary>
     Public Sub Run(ByVal form As Form, ByVal steps As Action)
+        Dim failure As Exception = Nothing
         AddHandler form.Shown, Sub() form.BeginInvoke(Sub()
-                                                           steps()
+                                                           Try
+                                                               steps()
+                                                           Catch ex As Exception
+                                                               failure = ex
+                                                           End Try
                                                            If Not form.IsDisposed Then form.Close()
                                                        End Sub)
         watcher.Start()
         form.ShowDialog()
         watcher.Stop()
+        If failure IsNot Nothing Then Throw New Exception("A step failed.", failure)
     End Sub
 
     ''' <summary>Runs the steps on this thread while answering message boxes and password prompts.</summary>

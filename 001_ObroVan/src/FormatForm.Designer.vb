@@ -159,15 +159,15 @@ Partial Class FormatForm
         '
         'cmbFormat
         '
-        Me.cmbFormat.DataSource = Me.dsFormats
-        Me.cmbFormat.DisplayMember = "Format.Description"
+        Me.cmbFormat.DataSource = Me.dtFormat
+        Me.cmbFormat.DisplayMember = "Description"
         Me.cmbFormat.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbFormat.FormattingEnabled = True
         Me.cmbFormat.Location = New System.Drawing.Point(105, 6)
         Me.cmbFormat.Name = "cmbFormat"
         Me.cmbFormat.Size = New System.Drawing.Size(167, 21)
         Me.cmbFormat.TabIndex = 10
-        Me.cmbFormat.ValueMember = "Format.ID"
+        Me.cmbFormat.ValueMember = "ID"
         '
         'dsFormats
         '
