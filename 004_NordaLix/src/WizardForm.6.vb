@@ -3,7 +3,7 @@ Imports System.IO
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports Microsoft.Win32
-Imports Logicity.Common
+Imports Selroro.Common
 
 Partial Public Class WizardForm
     Inherits System.Windows.Forms.Form
@@ -457,7 +457,7 @@ Partial Public Class WizardForm
 
         ' When getLicensedVersion returns the free-version string, the box is forced back to
         ' unchecked. That raises this handler once more, and it ends in the same branch.
-        If licenseFunctions.getLicensedVersion <> "Logicity (Free Version)" Then
+        If licenseFunctions.getLicensedVersion <> "Selroro (Free Version)" Then
             If chkMultiDBAuth.Checked = True Then
                 tcWizard.TabPages(2).Enabled = False
                 If opFileNameEncrypted.Checked = True Then
