@@ -117,8 +117,7 @@ Public Class ObroVanTests
         Assert.StartsWith("Action 0|Sales by region", Assert.Single(shown))
         Assert.Contains("North;1200.00", File.ReadAllText(Path.Combine(folder, "saved.txt")))
         Assert.False(File.Exists(Path.Combine(folder, "missing.txt")))
-        Dim forms As Object = Type.GetType("ObroVan.My.MyProject, Selroro Desktop").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim errors As ListView = Ui.Find(Of ListView)(CType(forms.ErrorForm, Form), "lstErrors")
+        Dim errors As ListView = Ui.Find(Of ListView)(Ui.DefaultForm(GetType(ObroVan.ErrorForm), "ErrorForm"), "lstErrors")
         Assert.Equal(missing.FileName & "|File not found.", errors.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).Last())
     End Sub
 

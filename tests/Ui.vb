@@ -9,6 +9,8 @@ Public Class Ui
     Public Answer As DialogResult = DialogResult.OK
     ''' <summary>What the password prompt is given.</summary>
     Public Password As String = ""
+    ''' <summary>What the Open and Save dialogs are given, when set.</summary>
+    Public FileName As String
     ''' <summary>Handlers of other windows by form type name; each returns True once it has closed its window.</summary>
     Public ReadOnly Handlers As New Dictionary(Of String, Func(Of Form, Boolean))
     Private WithEvents watcher As New Timer With {.Interval = 50}
@@ -21,6 +23,12 @@ Public Class Ui
             Threading.Thread.Sleep(20)
         End While
         Return condition()
+    End Function
+
+    ''' <summary>A program's default instance of a form (My.Forms), as its own code reaches it.</summary>
+    Public Shared Function DefaultForm(ByVal programType As Type, ByVal name As String) As Form
+        Dim forms As Object = programType.Assembly.GetType(programType.Namespace & ".My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty(name).GetValue(forms), Form)
     End Function
 
     Public Shared Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
@@ -65,6 +73,9 @@ Public Class Ui
                 Find(Of TextBox)(open, "txtPassword").Text = Password
                 Find(Of TextBox)(open, "txtConfirm").Text = Password
                 open.DialogResult = DialogResult.OK
+            ElseIf open.GetType().Name = "DialogForm" AndAlso open.Visible AndAlso FileName IsNot Nothing Then
+                open.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                open.Controls.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
             ElseIf Handlers.ContainsKey(open.GetType().Name) AndAlso open.Visible Then
                 Handlers(open.GetType().Name)(open)
             End If

@@ -417,7 +417,7 @@ Partial Public Class WizardForm
                     MsgBox("Unable to decrypt the Crystal Report file. Please verify your registration and try again.", MsgBoxStyle.Exclamation)
                     Exit Sub
                 Else
-                    threadGetParameters.RunWorkerAsync(Crypt.DecryptFile(sTemp))
+                    threadGetParameters.RunWorkerAsync(sTemp)
                 End If
             Else
                 ' RunWorkerAsync throws InvalidOperationException if the worker is still busy from
@@ -466,7 +466,7 @@ Partial Public Class WizardForm
                         MsgBox("Unable to decrypt the Crystal Report file. Please verify your registration and try again.", MsgBoxStyle.Exclamation)
                         Exit Sub
                     Else
-                        threadGetMultiDBAuth.RunWorkerAsync(Crypt.DecryptFile(sTemp))
+                        threadGetMultiDBAuth.RunWorkerAsync(sTemp)
                     End If
                 Else
                     threadGetMultiDBAuth.RunWorkerAsync(txtFileName.Text)
@@ -499,7 +499,7 @@ Partial Public Class WizardForm
                     MsgBox("Unable to decrypt the Crystal Report file. Please verify your registration and try again.", MsgBoxStyle.Exclamation)
                     Exit Sub
                 Else
-                    threadGetParameters.RunWorkerAsync(Crypt.DecryptFile(sTemp))
+                    threadGetParameters.RunWorkerAsync(sTemp)
                 End If
             Else
                 threadGetParameters.RunWorkerAsync(txtFileName.Text)

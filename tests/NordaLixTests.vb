@@ -1,0 +1,207 @@
+Imports System.IO
+Imports NordaLix
+Imports Selroro.Common
+
+''' <summary>
+''' N1 to N9: the designer's main window, wizard, parameter dialogs and scheduler, used through the
+''' default instances by which the program's forms reach each other.
+''' </summary>
+<Collection("registry")>
+Public Class NordaLixTests
+    Private ReadOnly folder As String = Directory.CreateDirectory(Sample.TempFile("")).FullName
+    Private ReadOnly report As String = Path.Combine(folder, "Sales.rpt")
+    Private ReadOnly ui As New Ui
+    Private ReadOnly main As MainForm = CType(Ui.DefaultForm(GetType(MainForm), "MainForm"), MainForm)
+
+    Public Sub New()
+        File.WriteAllLines(report, {"TITLE Sales", "PARAMETER Region|Which region?|discrete|multiple", _
+            "PARAMETER Period|Which dates?|range|single", "TABLE Orders|SalesDB", "ROW North;1200.00"})
+    End Sub
+
+    Private Function Form(ByVal name As String) As Form
+        Return Ui.DefaultForm(GetType(MainForm), name)
+    End Function
+
+    Private Sub Click(ByVal owner As Control, ByVal name As String)
+        Ui.Find(Of Button)(owner, name).PerformClick()
+    End Sub
+
+    ''' <summary>The main window's toolbar buttons are ToolStrip items.</summary>
+    Private Sub Tool(ByVal name As String)
+        main.Controls.Find("toolStrip1", True).Concat(main.Controls.OfType(Of ToolStrip)()).OfType(Of ToolStrip)() _
+            .SelectMany(Function(t) t.Items.OfType(Of ToolStripItem)()).First(Function(i) i.Name = name).PerformClick()
+    End Sub
+
+    Private Function Listed() As String()
+        Return Ui.Find(Of ListView)(main, "listView1").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+
+    ''' <summary>Runs the wizard from Add Action through its steps, as a user clicks them.</summary>
+    Private Sub AddSaveActionWithRangeParameter(ByVal name As String)
+        Click(main, "bttnAddAction")
+        Dim wizard As Form = Form("WizardForm")
+        Ui.Find(Of TextBox)(wizard, "txtDisplayName").Text = name
+        Click(wizard, "bttnNext")
+        Ui.Find(Of TextBox)(wizard, "txtFileName").Text = report
+        Click(wizard, "bttnNext")
+        Click(wizard, "bttnNext")
+        Ui.Find(Of RadioButton)(wizard, "opParameterSpecified").Checked = True
+        Dim available As ListBox = Ui.Find(Of ListBox)(wizard, "lstAvailParameters")
+        Assert.True(Ui.WaitFor(Function() available.Items.Count = 2))
+        available.SelectedItem = "Period"
+        Click(wizard, "bttnParamAdd")
+        Dim range As Form = Form("ParameterRangeForm")
+        Assert.Equal("Which dates?", Ui.Find(Of Label)(range, "lblParameterPrompt").Text)
+        Ui.Find(Of TextBox)(range, "txtParameterStart").Text = "2026-01-01"
+        Ui.Find(Of TextBox)(range, "txtParameterEnd").Text = "2026-03-31"
+        Click(range, "bttnOK")
+        Click(wizard, "bttnNext")
+        Click(wizard, "bttnNext")
+        Ui.Find(Of ComboBox)(wizard, "cmbAction").Text = "Save"
+        Ui.Find(Of ComboBox)(wizard, "cmbSaveFormat").Text = "Text (TXT)"
+        Ui.Find(Of TextBox)(wizard, "txtSaveDirectory").Text = folder
+        Ui.Find(Of TextBox)(wizard, "txtSaveFileName").Text = name & ".txt"
+        Click(wizard, "bttnNext")
+    End Sub
+
+    <Fact>
+    Public Sub WizardAddsASaveActionWithItsRangeParameterAndItRuns()
+        Dim solution As String = Path.Combine(folder, "weekly.rrd")
+        ui.FileName = solution
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         AddSaveActionWithRangeParameter("Weekly")
+                         Assert.Equal({"Weekly"}, Listed())
+                         Assert.EndsWith("*", main.Text)
+                         Tool("bttnSave")
+                         Assert.Equal("NordaLix - " & solution, main.Text)
+                         Ui.Find(Of ListView)(main, "listView1").Items(0).Selected = True
+                         Tool("bttnExecuteRRD")
+                         Ui.WaitFor(Function() File.Exists(Path.Combine(folder, "Weekly.txt")))
+                     End Sub)
+        Dim back As Sample = Sample.Read(solution)
+        Assert.Equal("Save", back.Actions(0).Action)
+        Assert.Equal("2026-01-01:2026-03-31", back.Parameters.Single(Function(p) p IsNot Nothing AndAlso p.ParameterName = "Period").Value)
+        Assert.Contains("Period: 2026-01-01 to 2026-03-31", File.ReadAllText(Path.Combine(folder, "Weekly.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub CustomFileFinishesAtTheFileStep()
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         Click(main, "bttnAddAction")
+                         Dim wizard As Form = Form("WizardForm")
+                         Ui.Find(Of TextBox)(wizard, "txtDisplayName").Text = "Notes"
+                         Click(wizard, "bttnNext")
+                         Ui.Find(Of RadioButton)(wizard, "opFileNameCustom").Checked = True
+                         Ui.Find(Of TextBox)(wizard, "txtFileName").Text = report
+                         Click(wizard, "bttnNext")
+                         Assert.True(wizard.IsDisposed)
+                     End Sub)
+        Dim actions() As actionList = CType(main.getActionList(), actionList())
+        Assert.Equal("Custom", actions(0).FileType)
+        Assert.Equal("Notes", actions(0).DisplayName)
+    End Sub
+    <Fact>
+    Public Sub MovingAndRemovingRealignIdsWithParametersAndLogins()
+        Dim actions() As actionList = {Sample.Action(0, report, "View"), Sample.Action(1, report, "Save"), Sample.Action(2, report, "Print")}
+        Dim parameters() As parameterList = {New parameterList(0, "Region", "", "0", False, "first"), New parameterList(2, "Region", "", "0", False, "third")}
+        Dim logins() As MultiDbAuthentication = {New MultiDbAuthentication(1, "SalesDB", "second", ""), New MultiDbAuthentication(2, "SalesDB", "third", "")}
+        Dim list As ListView = Ui.Find(Of ListView)(main, "listView1")
+        ui.Answer = DialogResult.No
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         main.putActionList(actions)
+                         main.putParameterList(parameters)
+                         main.putMultiDBAuthList(logins)
+                         main.rebuildList()
+                         list.Items(0).Selected = True
+                         Click(main, "bttnMoveDown")
+                         Assert.Equal({"Action 1", "Action 0", "Action 2"}, Listed())
+                         list.Items(0).Selected = True
+                         Click(main, "bttnRemoveAction")
+                     End Sub)
+        Dim kept() As actionList = CType(main.getActionList(), actionList())
+        Assert.Equal({"Action 0:0", "Action 2:1"}, kept.Select(Function(a) a.DisplayName & ":" & a.ID))
+        Assert.Equal({"first:0", "third:1"}, CType(main.getParameterList(), parameterList()).Select(Function(p) p.Value & ":" & p.actionID))
+        Assert.Equal({"third:1"}, CType(main.getMultiDBAuthList(), MultiDbAuthentication()).Select(Function(l) l.DatabaseUser & ":" & l.actionID))
+    End Sub
+
+    <Fact>
+    Public Sub WeeklyScheduleSavesATaskThatRunsTheSolutionQuietly()
+        Dim solution As String = Path.Combine(folder, "nightly.rrd")
+        Dim tasks As String = Directory.CreateDirectory(Path.Combine(folder, "tasks")).FullName
+        Environment.SetEnvironmentVariable("SELRORO_TASKS", tasks)
+        ui.FileName = solution
+        ui.Answer = DialogResult.No
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         main.putActionList({Sample.Action(0, report, "Save")})
+                         Tool("bttnSave")
+                         Tool("bttnSchedule")
+                         Dim schedule As Form = Form("ScheduleForm")
+                         Ui.Find(Of ComboBox)(schedule, "cmbFrequency").Text = "Weekly"
+                         Ui.Find(Of CheckBox)(schedule, "cbWeeklyMonday").Checked = True
+                         Ui.Find(Of TextBox)(schedule, "txtPassword").Text = "secret"
+                         Click(schedule, "bttnOK")
+                     End Sub)
+        Environment.SetEnvironmentVariable("SELRORO_TASKS", Nothing)
+        Assert.Contains("Solution successfully scheduled.  Would you like to view the advanced properties?", ui.Messages)
+        Dim task As String = File.ReadAllText(Path.Combine(tasks, "nightly.rrd.job"))
+        Assert.Contains("Selroro Desktop.exe", task)
+        Assert.Contains("CommandLine: --quiet """ & solution & """", task)
+        Assert.Contains("Trigger: ByWeek", task)
+        Assert.Contains("on Monday", task)
+        Assert.DoesNotContain("secret", task)
+    End Sub
+
+    <Fact>
+    Public Sub FreeEditionRefusesSolutionsWithEncryptedReports()
+        Dim encrypted As actionList = Sample.Action(0, Path.Combine(folder, "Sales.ert"), "View")
+        encrypted.FileType = "Encrypted Report"
+        ui.FileName = New Sample(encrypted).Write(Path.Combine(folder, "encrypted.rrd"))
+        ui.Run(main, Sub()
+                         Tool("bttnOpen")
+                         Assert.Empty(Listed())
+                     End Sub)
+        Assert.Contains("This solution file contains Encrypted Reports which are only supported by Selroro Pro or greater. Please check your registration and try again.", ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub MultipleValuesAreKeptAsACommaList()
+        Dim shownAgain As String() = Nothing, kept As String = ""
+        ui.Answer = DialogResult.No
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         Click(main, "bttnAddAction")
+                         Dim wizard As Form = Form("WizardForm")
+                         Ui.Find(Of TextBox)(wizard, "txtDisplayName").Text = "Regions"
+                         Click(wizard, "bttnNext")
+                         Ui.Find(Of TextBox)(wizard, "txtFileName").Text = report
+                         Click(wizard, "bttnNext")
+                         Click(wizard, "bttnNext")
+                         Ui.Find(Of RadioButton)(wizard, "opParameterSpecified").Checked = True
+                         Dim available As ListBox = Ui.Find(Of ListBox)(wizard, "lstAvailParameters")
+                         Ui.WaitFor(Function() available.Items.Count = 2)
+                         available.SelectedItem = "Region"
+                         Click(wizard, "bttnParamAdd")
+                         Dim values As Form = Form("ParameterDiscreteMultipleForm")
+                         For Each value As String In {"North", "South"}
+                             Ui.Find(Of TextBox)(values, "txtParameterValue").Text = value
+                             Click(values, "bttnAdd")
+                         Next
+                         Click(values, "bttnOK")
+                         Dim selected As ListBox = Ui.Find(Of ListBox)(wizard, "lstSelectedParameters")
+                         selected.SelectedItem = "Region"
+                         Click(wizard, "bttnParamEdit")
+                         values = Form("ParameterDiscreteMultipleForm")
+                         shownAgain = Ui.Find(Of ListBox)(values, "lstParameters").Items.Cast(Of String).ToArray()
+                         Click(values, "bttnCancel")
+                         kept = CType(wizard.GetType().GetMethod("getParameterList").Invoke(wizard, Nothing), parameterList()) _
+                             .First(Function(p) p IsNot Nothing AndAlso p.ParameterName = "Region").Value
+                         Click(wizard, "bttnCancel")
+                     End Sub)
+        Assert.Equal("North,South", kept)
+        Assert.Equal({"North", "South"}, shownAgain)
+    End Sub
+End Class
