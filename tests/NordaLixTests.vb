@@ -36,20 +36,32 @@ Public Class NordaLixTests
         Return Ui.Find(Of ListView)(main, "listView1").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function
 
-    ''' <summary>Runs the wizard from Add Action through its steps, as a user clicks them.</summary>
-    Private Sub AddSaveActionWithRangeParameter(ByVal name As String)
+    ''' <summary>New solution, Add Action, the display name, and on to the file step.</summary>
+    Private Function StartWizard(ByVal name As String) As Form
+        Tool("bttnNew")
         Click(main, "bttnAddAction")
         Dim wizard As Form = Form("WizardForm")
         Ui.Find(Of TextBox)(wizard, "txtDisplayName").Text = name
         Click(wizard, "bttnNext")
+        Return wizard
+    End Function
+
+    ''' <summary>From the file step to the report's parameters, and opens the dialog of one.</summary>
+    Private Sub OpenParameter(ByVal wizard As Form, ByVal name As String)
         Ui.Find(Of TextBox)(wizard, "txtFileName").Text = report
         Click(wizard, "bttnNext")
         Click(wizard, "bttnNext")
         Ui.Find(Of RadioButton)(wizard, "opParameterSpecified").Checked = True
         Dim available As ListBox = Ui.Find(Of ListBox)(wizard, "lstAvailParameters")
         Assert.True(Ui.WaitFor(Function() available.Items.Count = 2))
-        available.SelectedItem = "Period"
+        available.SelectedItem = name
         Click(wizard, "bttnParamAdd")
+    End Sub
+
+    ''' <summary>Runs the wizard from Add Action through its steps, as a user clicks them.</summary>
+    Private Sub AddSaveActionWithRangeParameter(ByVal name As String)
+        Dim wizard As Form = StartWizard(name)
+        OpenParameter(wizard, "Period")
         Dim range As Form = Form("ParameterRangeForm")
         Assert.Equal("Which dates?", Ui.Find(Of Label)(range, "lblParameterPrompt").Text)
         Ui.Find(Of TextBox)(range, "txtParameterStart").Text = "2026-01-01"
@@ -69,7 +81,6 @@ Public Class NordaLixTests
         Dim solution As String = Path.Combine(folder, "weekly.rrd")
         ui.FileName = solution
         ui.Run(main, Sub()
-                         Tool("bttnNew")
                          AddSaveActionWithRangeParameter("Weekly")
                          Assert.Equal({"Weekly"}, Listed())
                          Assert.EndsWith("*", main.Text)
@@ -88,11 +99,7 @@ Public Class NordaLixTests
     <Fact>
     Public Sub CustomFileFinishesAtTheFileStep()
         ui.Run(main, Sub()
-                         Tool("bttnNew")
-                         Click(main, "bttnAddAction")
-                         Dim wizard As Form = Form("WizardForm")
-                         Ui.Find(Of TextBox)(wizard, "txtDisplayName").Text = "Notes"
-                         Click(wizard, "bttnNext")
+                         Dim wizard As Form = StartWizard("Notes")
                          Ui.Find(Of RadioButton)(wizard, "opFileNameCustom").Checked = True
                          Ui.Find(Of TextBox)(wizard, "txtFileName").Text = report
                          Click(wizard, "bttnNext")
@@ -172,19 +179,8 @@ Public Class NordaLixTests
         Dim shownAgain As String() = Nothing, kept As String = ""
         ui.Answer = DialogResult.No
         ui.Run(main, Sub()
-                         Tool("bttnNew")
-                         Click(main, "bttnAddAction")
-                         Dim wizard As Form = Form("WizardForm")
-                         Ui.Find(Of TextBox)(wizard, "txtDisplayName").Text = "Regions"
-                         Click(wizard, "bttnNext")
-                         Ui.Find(Of TextBox)(wizard, "txtFileName").Text = report
-                         Click(wizard, "bttnNext")
-                         Click(wizard, "bttnNext")
-                         Ui.Find(Of RadioButton)(wizard, "opParameterSpecified").Checked = True
-                         Dim available As ListBox = Ui.Find(Of ListBox)(wizard, "lstAvailParameters")
-                         Ui.WaitFor(Function() available.Items.Count = 2)
-                         available.SelectedItem = "Region"
-                         Click(wizard, "bttnParamAdd")
+                         Dim wizard As Form = StartWizard("Regions")
+                         OpenParameter(wizard, "Region")
                          Dim values As Form = Form("ParameterDiscreteMultipleForm")
                          For Each value As String In {"North", "South"}
                              Ui.Find(Of TextBox)(values, "txtParameterValue").Text = value
