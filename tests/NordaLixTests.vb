@@ -135,6 +135,30 @@ Public Class NordaLixTests
     End Sub
 
     <Fact>
+    Public Sub EditFillsTheWizardFromTheActionAndKeepsItOnFinish()
+        Dim action As actionList = Sample.Action(0, report, "Save")
+        action.SaveOptions.FileFormat = "Text (TXT)"
+        action.EmailOptions.AttachmentFormat = "Microsoft Word (DOC)"
+        Dim shown As String = ""
+        ui.Answer = DialogResult.No
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         main.putActionList({action})
+                         main.rebuildList()
+                         Ui.Find(Of ListView)(main, "listView1").Items(0).Selected = True
+                         Click(main, "bttnEditAction")
+                         Dim wizard As Form = Form("WizardForm")
+                         shown = String.Join("|", {"txtDisplayName", "txtFileName", "cmbAction", "cmbSaveFormat", "cmbEmailFormat"} _
+                                             .Select(Function(n) wizard.Controls.Find(n, True)(0).Text))
+                         Ui.Find(Of TabControl)(wizard, "tcWizard").SelectedIndex = 5
+                         Click(wizard, "bttnNext")
+                     End Sub)
+        Assert.Equal("Action 0|" & report & "|Save|Text (TXT)|Microsoft Word (DOC)", shown)
+        Dim kept As actionList = CType(main.getActionList(), actionList())(0)
+        Assert.Equal("Text (TXT)|Microsoft Word (DOC)", kept.SaveOptions.FileFormat & "|" & kept.EmailOptions.AttachmentFormat)
+    End Sub
+
+    <Fact>
     Public Sub WeeklyScheduleSavesATaskThatRunsTheSolutionQuietly()
         Dim solution As String = Path.Combine(folder, "nightly.rrd")
         Dim tasks As String = Directory.CreateDirectory(Path.Combine(folder, "tasks")).FullName

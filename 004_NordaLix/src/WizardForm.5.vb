@@ -204,6 +204,11 @@ Partial Public Class WizardForm
 
 
 
+        ' The format lists are built before an edited action fills them in, so its formats stay
+        ' chosen.
+        buildEmailAttachmentFormatList()
+        buildSaveAttachmentFormatList()
+
         If MainForm.getSelectedItemCount() > 0 Then
             ' Only the last selected item's index survives this loop, so with several rows
             ' selected the wizard edits the last one. currentitem is typed Object, so Index is
@@ -383,9 +388,6 @@ Partial Public Class WizardForm
                 cmbPrinters.Text = Drawing.Printing.PrinterSettings.InstalledPrinters.Item(counter)
             End If
         Next
-
-        buildEmailAttachmentFormatList()
-        buildSaveAttachmentFormatList()
 
     End Sub
 
