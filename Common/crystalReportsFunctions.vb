@@ -113,11 +113,7 @@ Public Module crystalReportsFunctions
     Public Sub emailCrystalReport(ByVal report As ReportDocument, ByVal actions() As actionList, ByVal id As Integer)
         Dim action As actionList = findAction(actions, id)
         Dim options As emailOptionList = action.EmailOptions
-        If options.EmailSupressIfNoRecords AndAlso report.Rows.Count = 0 Then
-            writeLog(action, "Suppressed: no records")
-            Exit Sub
-        End If
-        Try
+        runOutput(report, action, options.EmailSupressIfNoRecords, Function()
             Dim extension As String = ""
             Dim formatType As ExportFormatType = exportFormat(options.AttachmentFormat, extension)
             Dim fileName As String = options.AttachmentFileName
@@ -149,10 +145,8 @@ Public Module crystalReportsFunctions
                     client.Send(message)
                 End Using
             End Using
-            writeLog(action, "Sent to " & options.Recipients)
-        Catch ex As Exception
-            writeLog(action, "Failed: " & ex.Message)
-        End Try
+            Return "Sent to " & options.Recipients
+        End Function)
     End Sub
 
     Private Sub addAddresses(ByVal addresses As MailAddressCollection, ByVal list As String)
@@ -164,27 +158,17 @@ Public Module crystalReportsFunctions
     Public Sub saveCrystalReport(ByVal report As ReportDocument, ByVal actions() As actionList, ByVal id As Integer)
         Dim action As actionList = findAction(actions, id)
         Dim options As saveOptionList = action.SaveOptions
-        If options.SaveSupressIfNoRecords AndAlso report.Rows.Count = 0 Then
-            writeLog(action, "Suppressed: no records")
-            Exit Sub
-        End If
         Dim fileName As String = Path.Combine(options.DestinationDirectory, options.FileName)
-        Try
+        runOutput(report, action, options.SaveSupressIfNoRecords, Function()
             report.ExportToDisk(exportFormat(options.FileFormat, ""), fileName)
-            writeLog(action, "Saved to " & fileName)
-        Catch ex As Exception
-            writeLog(action, "Failed: " & ex.Message)
-        End Try
+            Return "Saved to " & fileName
+        End Function)
     End Sub
 
     Public Sub printCrystalReport(ByVal report As ReportDocument, ByVal actions() As actionList, ByVal id As Integer)
         Dim action As actionList = findAction(actions, id)
         Dim options As printOptionList = action.PrintOptions
-        If options.PrintSupressIfNoRecords AndAlso report.Rows.Count = 0 Then
-            writeLog(action, "Suppressed: no records")
-            Exit Sub
-        End If
-        Try
+        runOutput(report, action, options.PrintSupressIfNoRecords, Function()
             If options.PrinterName <> "" Then report.PrintOptions.PrinterName = options.PrinterName
             If options.PrintOrientation = "Landscape" Then
                 report.PrintOptions.PaperOrientation = PaperOrientation.Landscape
@@ -192,7 +176,21 @@ Public Module crystalReportsFunctions
                 report.PrintOptions.PaperOrientation = PaperOrientation.Portrait
             End If
             report.PrintToPrinter(1, False, 0, 0)
-            writeLog(action, "Printed")
+            Return "Printed"
+        End Function)
+    End Sub
+
+    ''' <summary>
+    ''' Logs that it did nothing when suppress-if-no-records is set and the report has no records;
+    ''' else runs the output and logs its outcome, or its failure.
+    ''' </summary>
+    Private Sub runOutput(ByVal report As ReportDocument, ByVal action As actionList, ByVal suppress As Boolean, ByVal output As Func(Of String))
+        If suppress AndAlso report.Rows.Count = 0 Then
+            writeLog(action, "Suppressed: no records")
+            Exit Sub
+        End If
+        Try
+            writeLog(action, output())
         Catch ex As Exception
             writeLog(action, "Failed: " & ex.Message)
         End Try

@@ -44,13 +44,17 @@ Public Module fileIO
         Dim xml As New StringWriter
         Dim content As New solutionFile With {.Actions = actions, .Parameters = parameters, .Settings = settings, .Logins = logins}
         Call New XmlSerializer(GetType(solutionFile)).Serialize(xml, content)
+        Dim kind As String = "", code As String = Nothing
         If settings(0) IsNot Nothing AndAlso settings(0).Password <> "" Then
-            File.WriteAllText(fileName, Header & " Password" & vbCrLf & Convert.ToBase64String(Crypt.Transform(Encoding.UTF8.GetBytes(xml.ToString()), settings(0).Password, True)))
+            kind = " Password"
+            code = settings(0).Password
         ElseIf settings(0) IsNot Nothing AndAlso settings(0).Encrypted Then
-            File.WriteAllText(fileName, Header & " Encrypted" & vbCrLf & Convert.ToBase64String(Crypt.Transform(Encoding.UTF8.GetBytes(xml.ToString()), licenseFunctions.getLicensedCompany(), True)))
-        Else
-            File.WriteAllText(fileName, Header & vbCrLf & xml.ToString())
+            kind = " Encrypted"
+            code = licenseFunctions.getLicensedCompany()
         End If
+        Dim text As String = xml.ToString()
+        If code IsNot Nothing Then text = Convert.ToBase64String(Crypt.Transform(Encoding.UTF8.GetBytes(text), code, True))
+        File.WriteAllText(fileName, Header & kind & vbCrLf & text)
     End Sub
 
     ''' <summary>
@@ -62,11 +66,13 @@ Public Module fileIO
         Dim lines As String() = File.ReadAllText(fileName).Split(New String() {vbCrLf}, 2, StringSplitOptions.None)
         If Not lines(0).StartsWith(Header) Then Throw New InvalidDataException(fileName & " is not a solution file.")
         Dim xml As String = lines(1)
+        Dim code As String = Nothing
         If lines(0) = Header & " Password" Then
-            xml = Encoding.UTF8.GetString(Crypt.Transform(Convert.FromBase64String(xml), Crypt.GetPassword(False), False))
+            code = Crypt.GetPassword(False)
         ElseIf lines(0) = Header & " Encrypted" Then
-            xml = Encoding.UTF8.GetString(Crypt.Transform(Convert.FromBase64String(xml), licenseFunctions.getLicensedCompany(), False))
+            code = licenseFunctions.getLicensedCompany()
         End If
+        If code IsNot Nothing Then xml = Encoding.UTF8.GetString(Crypt.Transform(Convert.FromBase64String(xml), code, False))
         Dim content As solutionFile = CType(New XmlSerializer(GetType(solutionFile)).Deserialize(New StringReader(xml)), solutionFile)
         actions = content.Actions
         parameters = content.Parameters

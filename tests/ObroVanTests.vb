@@ -80,15 +80,15 @@ Public Class ObroVanTests
         Assert.Equal("", RunQuiet("--quiet", New Sample(SaveAction(0, "other.txt")).Write(Path.Combine(folder, "solution.txt"))))
         Assert.Empty(Directory.GetFiles(folder, "*.txt").Select(Function(f) Path.GetFileName(f)).Except({"solution.txt"}))
     End Sub
+
     ''' <summary>Records the text a viewer shows once its report is loaded, then closes it.</summary>
-    Private Shared Function ReadViewer(ByVal shown As List(Of String)) As Func(Of Form, Boolean)
-        Return Function(viewer)
+    Private Shared Function ReadViewer(ByVal shown As List(Of String)) As Action(Of Form)
+        Return Sub(viewer)
                    Dim control As Control = Ui.Find(Of Control)(viewer, "CrystalReportViewer1")
-                   If CType(control, CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource Is Nothing Then Return False
+                   If CType(control, CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource Is Nothing Then Return
                    shown.Add(viewer.Text & "|" & control.Controls.OfType(Of TextBox)().First().Text)
                    viewer.Close()
-                   Return True
-               End Function
+               End Sub
     End Function
 
     <Fact>

@@ -11,8 +11,8 @@ Public Class Ui
     Public Password As String = ""
     ''' <summary>What the Open and Save dialogs are given, when set.</summary>
     Public FileName As String
-    ''' <summary>Handlers of other windows by form type name; each returns True once it has closed its window.</summary>
-    Public ReadOnly Handlers As New Dictionary(Of String, Func(Of Form, Boolean))
+    ''' <summary>Handlers of other windows by form type name, called on each tick while the window is open.</summary>
+    Public ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
     Private WithEvents watcher As New Timer With {.Interval = 50}
 
     ''' <summary>Pumps messages until the condition holds, for at most 30 seconds.</summary>
