@@ -139,6 +139,7 @@ Public Class NordaLixTests
         Dim action As actionList = Sample.Action(0, report, "Save")
         action.SaveOptions.FileFormat = "Text (TXT)"
         action.EmailOptions.AttachmentFormat = "Microsoft Word (DOC)"
+        action.EmailOptions.AttachmentFileName = "Sales.doc"
         Dim shown As String = ""
         ui.Answer = DialogResult.No
         ui.Run(main, Sub()
@@ -150,12 +151,14 @@ Public Class NordaLixTests
                          Dim wizard As Form = Form("WizardForm")
                          shown = String.Join("|", {"txtDisplayName", "txtFileName", "cmbAction", "cmbSaveFormat", "cmbEmailFormat"} _
                                              .Select(Function(n) wizard.Controls.Find(n, True)(0).Text))
+                         Ui.Find(Of ComboBox)(wizard, "cmbEmailFormat").Text = "Microsoft Excel Workbook Data-Only (XLSX)"
+                         shown &= "|" & Ui.Find(Of TextBox)(wizard, "txtEmailFileName").Text
                          Ui.Find(Of TabControl)(wizard, "tcWizard").SelectedIndex = 5
                          Click(wizard, "bttnNext")
                      End Sub)
-        Assert.Equal("Action 0|" & report & "|Save|Text (TXT)|Microsoft Word (DOC)", shown)
+        Assert.Equal("Action 0|" & report & "|Save|Text (TXT)|Microsoft Word (DOC)|Sales.xlsx", shown)
         Dim kept As actionList = CType(main.getActionList(), actionList())(0)
-        Assert.Equal("Text (TXT)|Microsoft Word (DOC)", kept.SaveOptions.FileFormat & "|" & kept.EmailOptions.AttachmentFormat)
+        Assert.Equal("Text (TXT)|Microsoft Excel Workbook Data-Only (XLSX)", kept.SaveOptions.FileFormat & "|" & kept.EmailOptions.AttachmentFormat)
     End Sub
 
     <Fact>

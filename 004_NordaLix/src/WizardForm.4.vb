@@ -283,7 +283,7 @@ Partial Public Class WizardForm
                 txtEmailFileName.Text = FileNameWithoutExtension(txtFileName.Text) & ".xls"
             ' This label is compared by exact text, so it must match the e-mail combo box entry
             ' character for character.
-            Case "Microsoft Excel Workbook Data Only (XLSX)"
+            Case "Microsoft Excel Workbook Data-Only (XLSX)"
                 txtEmailFileName.Text = FileNameWithoutExtension(txtFileName.Text) & ".xlsx"
             Case "Microsoft Word (DOC)"
                 txtEmailFileName.Text = FileNameWithoutExtension(txtFileName.Text) & ".doc"
