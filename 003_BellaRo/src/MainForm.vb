@@ -48,6 +48,7 @@ Public Class MainForm
                 infile = New FileStream(txtInputFile.Text, FileMode.Open, FileAccess.Read)
                 outfile = New FileStream(txtOutputFile.Text, FileMode.Create)
             Catch ex As Exception
+                If infile IsNot Nothing Then infile.Close()
                 MsgBox("Unable to encrypt file. " & ex.ToString)
                 Exit Sub
             End Try
@@ -79,6 +80,8 @@ Public Class MainForm
                 infile.Close()
                 outfile.Close()
             Catch ex As Exception
+                infile.Close()
+                outfile.Close()
                 MsgBox("Unable to encrypt file. " & ex.ToString)
                 Exit Sub
             End Try
