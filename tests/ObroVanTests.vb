@@ -30,7 +30,17 @@ Public Class ObroVanTests
 
     ''' <summary>Runs the runner as a scheduled task starts it, and returns what it printed.</summary>
     Private Function RunQuiet(ByVal ParamArray args() As String) As String
-        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(Path.GetDirectoryName(GetType(ObroVanTests).Assembly.Location), "Selroro Desktop.exe") & """ " & _
+        Return Run("Selroro Desktop.exe", args)
+    End Function
+
+    ''' <summary>Starts the runner's window in a process of its own (RunnerHost), and returns what it showed.</summary>
+    Private Function RunWindow(ByVal openFile As String, ByVal ParamArray args() As String) As String
+        Environment.SetEnvironmentVariable("OPEN_FILE", openFile)
+        Return Run("Tests.exe", args)
+    End Function
+
+    Private Function Run(ByVal program As String, ByVal args() As String) As String
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(Path.GetDirectoryName(GetType(ObroVanTests).Assembly.Location), program) & """ " & _
                                           String.Join(" ", args.Select(Function(a) """" & a & """"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardInput = True}
         Using runner As Process = Process.Start(start)
@@ -81,8 +91,24 @@ Public Class ObroVanTests
         Assert.Empty(Directory.GetFiles(folder, "*.txt").Select(Function(f) Path.GetFileName(f)).Except({"solution.txt"}))
     End Sub
 
+    <Fact>
+    Public Sub QuietFlagAfterAnotherArgumentStillRunsTheSolution()
+        RunQuiet("extra", "--quiet", New Sample(SaveAction(0, "late.txt")).Write(Path.Combine(folder, "late.rrd")))
+        Assert.True(File.Exists(Path.Combine(folder, "late.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub WindowRunOpensReportsWhateverTheirCaseAndSaysWhyASolutionCannotBeRead()
+        Dim capitals As String = Path.Combine(folder, "SALES.RPT"), broken As String = Path.Combine(folder, "broken.rrd")
+        File.Copy(report, capitals)
+        File.WriteAllText(broken, "not a solution")
+        Assert.Equal("viewer: " & report & "|Sales by region" & Environment.NewLine & "ended" & Environment.NewLine, RunWindow(Nothing, report))
+        Assert.Equal("viewer: " & capitals & "|Sales by region" & Environment.NewLine & "ended" & Environment.NewLine, RunWindow(capitals))
+        Assert.Equal("message: Unable to open solution file.  " & broken & " is not a solution file." & Environment.NewLine, RunWindow(Nothing, broken))
+    End Sub
+
     ''' <summary>Records the text a viewer shows once its report is loaded, then closes it.</summary>
-    Private Shared Function ReadViewer(ByVal shown As List(Of String)) As Action(Of Form)
+    Friend Shared Function ReadViewer(ByVal shown As List(Of String)) As Action(Of Form)
         Return Sub(viewer)
                    Dim control As Control = Ui.Find(Of Control)(viewer, "CrystalReportViewer1")
                    If CType(control, CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource Is Nothing Then Return
@@ -99,13 +125,21 @@ Public Class ObroVanTests
         Call New ObroVan.ViewerForm(0, solution.Actions, solution.Parameters, solution.Settings, solution.Logins).Show()
         ui.Watch(Sub() Ui.WaitFor(Function() shown.Count = 1))
         Assert.StartsWith("Action 0|Sales by region" & Environment.NewLine & "Region: North, %ORDER_ID%West", Assert.Single(shown))
+
+        Dim broken As String = Path.Combine(folder, "broken.rpt")
+        File.WriteAllText(broken, "not a report")
+        Call New ObroVan.ViewerForm(0, {Sample.Action(0, broken, "View")}, solution.Parameters, solution.Settings, solution.Logins).Show()
+        ui.Watch(Sub() Ui.WaitFor(Function() shown.Count = 2))
+        Assert.Equal({"Unable to load report.  Not a report line: not a report"}, ui.Messages)
     End Sub
 
     <Fact>
-    Public Sub ProgressRunViewsSavesAndListsTheMissingFile()
-        Dim missing As actionList = SaveAction(1, "missing.txt")
+    Public Sub ProgressRunViewsSavesAndListsTheMissingFileAndTheFailedReport()
+        Dim missing As actionList = SaveAction(1, "missing.txt"), broken As actionList = SaveAction(2, "broken.txt")
         missing.FileName = Path.Combine(folder, "missing.rpt")
-        Dim solution As New Sample(Sample.Action(0, report, "View"), missing, SaveAction(2, "saved.txt"))
+        broken.FileName = Path.Combine(folder, "broken.rpt")
+        File.WriteAllText(broken.FileName, "not a report")
+        Dim solution As New Sample(Sample.Action(0, report, "View"), missing, broken, SaveAction(3, "saved.txt"))
         Dim shown As New List(Of String), ui As New Ui
         ui.Handlers("ViewerForm") = ReadViewer(shown)
 
@@ -118,7 +152,23 @@ Public Class ObroVanTests
         Assert.Contains("North;1200.00", File.ReadAllText(Path.Combine(folder, "saved.txt")))
         Assert.False(File.Exists(Path.Combine(folder, "missing.txt")))
         Dim errors As ListView = Ui.Find(Of ListView)(Ui.DefaultForm(GetType(ObroVan.ErrorForm), "ErrorForm"), "lstErrors")
-        Assert.Equal(missing.FileName & "|File not found.", errors.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).Last())
+        Assert.Equal({missing.FileName & "|File not found.", broken.FileName & "|Not a report line: not a report"}, _
+                     errors.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).Skip(errors.Items.Count - 2))
+    End Sub
+
+    <Fact>
+    Public Sub WorkspaceOpensTheActionOfTheRowDoubleClicked()
+        Dim solution As New Sample(Nothing, Sample.Action(1, report, "View"))
+        Dim workspace As New ObroVan.WorkspaceForm(solution.Actions, solution.Parameters, solution.Settings, solution.Logins)
+        Dim shown As New List(Of String), ui As New Ui
+        ui.Handlers("ViewerForm") = ReadViewer(shown)
+        ui.Run(workspace, Sub()
+                              Dim list As ListView = Ui.Find(Of ListView)(workspace, "listView1")
+                              list.Items(0).Selected = True
+                              workspace.GetType().GetMethod("listView1_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                                  .Invoke(workspace, {list, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+                          End Sub)
+        Assert.StartsWith("Action 1|Sales by region", Assert.Single(shown))
     End Sub
 
     <Fact>

@@ -11,6 +11,8 @@ Public Class Ui
     Public Password As String = ""
     ''' <summary>What the Open and Save dialogs are given, when set.</summary>
     Public FileName As String
+    ''' <summary>Prints each message as it is answered.</summary>
+    Public Echo As Boolean
     ''' <summary>Handlers of other windows by form type name, called on each tick while the window is open.</summary>
     Public ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
     Private WithEvents watcher As New Timer With {.Interval = 50}
@@ -68,6 +70,7 @@ Public Class Ui
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If open.GetType().Name = "MessageBoxForm" AndAlso open.Visible Then
                 Messages.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open)))
+                If Echo Then Console.WriteLine("message: " & Messages.Last())
                 open.DialogResult = Answer
             ElseIf open.Text = "Password" AndAlso open.Visible Then
                 Find(Of TextBox)(open, "txtPassword").Text = Password

@@ -12,7 +12,7 @@ python3 tests/smtp_sink.py "$SELRORO_SMTP_PORT" "$SELRORO_MAIL" &
 sink=$!
 trap 'kill $sink' EXIT
 set +e
-timeout 1800 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" tests/bin/Debug/net48/Tests.dll -noappdomain -parallel none -xml "$scratch/results.xml" "$@"
+timeout 1800 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" tests/bin/Debug/net48/Tests.exe -noappdomain -parallel none -xml "$scratch/results.xml" "$@"
 python3 - "$scratch/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")

@@ -14,10 +14,12 @@ Public Class Main
             Select Case Environment.GetCommandLineArgs()(i).ToLower
                 Case "--quiet"
                     quiet = True
-                    template = Environment.GetCommandLineArgs()(i + 1)
-                    ' This counts all arguments, not the position of --quiet, so an output path is
-                    ' read only when at least three arguments follow the executable.
-                    If Environment.GetCommandLineArgs.GetUpperBound(0) > 2 Then
+                    ' With no argument after --quiet the template stays empty, and nothing runs.
+                    If Environment.GetCommandLineArgs.GetUpperBound(0) > i Then
+                        template = Environment.GetCommandLineArgs()(i + 1)
+                    End If
+                    ' An output path is read only when an argument follows the template.
+                    If Environment.GetCommandLineArgs.GetUpperBound(0) > i + 1 Then
                         outputFile = Environment.GetCommandLineArgs()(i + 2)
                     End If
             End Select

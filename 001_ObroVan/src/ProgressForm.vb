@@ -39,7 +39,7 @@ Public Class ProgressForm
                 Dim sFileName As String = System.Environment.GetCommandLineArgs(1)
                 lblProcessingFile.Text = "Processing " & System.IO.Path.GetFileName(sFileName)
                 Me.Refresh()
-                If sFileName.EndsWith("rpt") = True Then
+                If sFileName.EndsWith("rpt", StringComparison.OrdinalIgnoreCase) = True Then
                     Me.Visible = True
                     Me.Refresh()
                     ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
@@ -51,8 +51,9 @@ Public Class ProgressForm
                     Me.Hide()
                     Me.Refresh()
                     Dim iResult As DialogResult = oform.ShowDialog()
+                    bSaveReport = True
                     Me.Close()
-                ElseIf sFileName.EndsWith("ert") = True Then
+                ElseIf sFileName.EndsWith("ert", StringComparison.OrdinalIgnoreCase) = True Then
                     Me.Visible = True
                     Me.Refresh()
                     ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
@@ -64,27 +65,32 @@ Public Class ProgressForm
                     Me.Hide()
                     Me.Refresh()
                     Dim iResult As DialogResult = oform.ShowDialog()
+                    bSaveReport = True
                     Me.Close()
                 End If
 
-                Dim sConfirm As String = ""
-                If System.Environment.GetCommandLineArgs.GetUpperBound(0) > 1 Then
-                    If Not Selroro.Common.LicenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
-                        sConfirm = System.Environment.GetCommandLineArgs(2)
+                If bSaveReport = False Then
+                    Dim sConfirm As String = ""
+                    If System.Environment.GetCommandLineArgs.GetUpperBound(0) > 1 Then
+                        If Not Selroro.Common.LicenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
+                            sConfirm = System.Environment.GetCommandLineArgs(2)
+                        End If
                     End If
+
+                    Try
+                        Selroro.Common.fileIO.readSolution(sFileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
+                    Catch ex As Exception
+                        If ex.Message = "Padding is invalid and cannot be removed." Then
+                            MsgBox("Invalid password.", MsgBoxStyle.Critical)
+                        Else
+                            MsgBox("Unable to open solution file.  " & ex.Message, MsgBoxStyle.Critical)
+                        End If
+                        End
+                    End Try
+
+                    Selroro.Common.fileIO.replaceVariables(ActiveActionList, sConfirm)
+                    Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, sConfirm)
                 End If
-
-                Try
-                    Selroro.Common.fileIO.readSolution(sFileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
-                Catch ex As Exception
-                    If ex.Message = "Padding is invalid and cannot be removed." Then
-                        MsgBox("Invalid password.", MsgBoxStyle.Critical)
-                    End If
-                    End
-                End Try
-
-                Selroro.Common.fileIO.replaceVariables(ActiveActionList, sConfirm)
-                Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, sConfirm)
 
             Else
                 Dim oOpenFileDialog As New OpenFileDialog
@@ -99,7 +105,7 @@ Public Class ProgressForm
                     Dim sFileName As String = oOpenFileDialog.FileName
                     lblProcessingFile.Text = "Processing " & System.IO.Path.GetFileName(sFileName)
                     Me.Refresh()
-                    If sFileName.EndsWith("rpt") = True Then
+                    If sFileName.EndsWith("rpt", StringComparison.OrdinalIgnoreCase) = True Then
                         Me.Visible = True
                         Me.Refresh()
                         ActiveViewerOptionList(0) = New Selroro.Common.viewerOptionList(True, True, True, True, True, True, True, True, True, True, 1, True, True, True, True, False, False, 0)
@@ -114,7 +120,7 @@ Public Class ProgressForm
                         bSaveReport = True
                         Me.Close()
 
-                    ElseIf sFileName.EndsWith("ert") = True Then
+                    ElseIf sFileName.EndsWith("ert", StringComparison.OrdinalIgnoreCase) = True Then
 
                         Me.Visible = True
                         Me.Refresh()
@@ -137,6 +143,8 @@ Public Class ProgressForm
                         Catch ex As Exception
                             If ex.Message = "Padding is invalid and cannot be removed." Then
                                 MsgBox("Invalid password.", MsgBoxStyle.Critical)
+                            Else
+                                MsgBox("Unable to open solution file.  " & ex.Message, MsgBoxStyle.Critical)
                             End If
                             End
                         End Try
@@ -254,6 +262,7 @@ Public Class ProgressForm
                 Dim procstartinfo = New ProcessStartInfo(ActiveActionList(i).FileName)
                 proc.StartInfo = procstartinfo
                 proc.Start()
+                proc.Dispose()
             End If
         Next
     End Sub
@@ -264,9 +273,13 @@ Public Class ProgressForm
     End Sub
 
     Private Sub threadRunReport_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles threadRunReport.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            bttnError.Visible = True
+            ErrorForm.putError(ActiveActionList(iRecordNumber).FileName, e.Error.Message)
+        End If
         If iRecordNumber <> ActiveActionList.GetUpperBound(0) Then
             processActionList(iRecordNumber + 1)
-        Else
+        ElseIf bttnError.Visible = False Then
             Me.Close()
         End If
     End Sub

@@ -171,10 +171,12 @@ Public Class ViewerForm
     End Sub
     ''' <summary>
     ''' Runs back on the UI thread, where the viewer control may be touched. If getCrystalReport
-    ''' threw, crReport still holds the previous document, and that document is what gets shown.
+    ''' threw, the user is told why, and crReport still holds the previous document, which is what
+    ''' gets shown.
     ''' </summary>
     Private Sub threadRunReport_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles threadRunReport.RunWorkerCompleted
 
+        If e.Error IsNot Nothing Then MsgBox("Unable to load report.  " & e.Error.Message, MsgBoxStyle.Exclamation)
         CrystalReportViewer1.ReportSource = crReport
 
         Try
@@ -292,11 +294,11 @@ Public Class ViewerForm
                         With objFmtOpts
                             ' The cast reaches the page-range members declared on
                             ' PdfRtfWordFormatOptions.
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).FirstPageNumber = readFormatsConfigFile("RichText", "FirstPageNumber", "1")
-                            .InsertPageBreaks = readFormatsConfigFile("RichText", "InsertPageBreaks", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).LastPageNumber = readFormatsConfigFile("RichText", "LastPageNumber", "999")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).PrintOnLoad = readFormatsConfigFile("RichText", "PrintOnLoad", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).UsePageRange = readFormatsConfigFile("RichText", "UsePageRange", "False")
+                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).FirstPageNumber = readFormatsConfigFile("EditableRTF", "FirstPageNumber", "1")
+                            .InsertPageBreaks = readFormatsConfigFile("EditableRTF", "InsertPageBreaks", "False")
+                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).LastPageNumber = readFormatsConfigFile("EditableRTF", "LastPageNumber", "999")
+                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).PrintOnLoad = readFormatsConfigFile("EditableRTF", "PrintOnLoad", "False")
+                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).UsePageRange = readFormatsConfigFile("EditableRTF", "UsePageRange", "False")
                         End With
                         objCrExportOptions.ExportFormatOptions = objFmtOpts
 
@@ -457,6 +459,8 @@ Public Class ViewerForm
                 objCrExportOptions.ExportDestinationOptions = objDiskOpts
                 objCrExportOptions.ExportDestinationType = ExportDestinationType.DiskFile
                 objCrExportOptions.ExportFormatType = ExportFormatType.PortableDocFormat
+                ' The report's options may still hold an earlier export's format options.
+                objCrExportOptions.ExportFormatOptions = Nothing
                 objDiskOpts.DiskFileName = filePath & fileName & ".pdf"
                 crReport.Export(objCrExportOptions)
 
@@ -493,6 +497,8 @@ Public Class ViewerForm
                 objCrExportOptions.ExportDestinationOptions = objDiskOpts
                 objCrExportOptions.ExportDestinationType = ExportDestinationType.DiskFile
                 objCrExportOptions.ExportFormatType = ExportFormatType.Excel
+                ' The report's options may still hold an earlier export's format options.
+                objCrExportOptions.ExportFormatOptions = Nothing
                 objDiskOpts.DiskFileName = filePath & fileName & ".xls"
                 crReport.Export(objCrExportOptions)
 
@@ -552,10 +558,11 @@ Public Class ViewerForm
                     objCrExportOptions.ExportDestinationOptions = objDiskOpts
                     objCrExportOptions.ExportDestinationType = ExportDestinationType.DiskFile
                     objCrExportOptions.ExportFormatType = exportGetType(exportFormat)
+                    ' The report's options may still hold an earlier export's format options.
+                    objCrExportOptions.ExportFormatOptions = Nothing
 
                     ' Only these three formats get the page range chosen in FormatForm. Other
-                    ' formats keep the ExportFormatOptions already held by the report's
-                    ' ExportOptions.
+                    ' formats export with their default options.
                     If exportFormat = "PortableDocFormat" Or exportFormat = "WordForWindows" Or exportFormat = "RichText" Then
                         objPdfRtfWordOptns.FirstPageNumber = frmFormat.getFirstPage
                         objPdfRtfWordOptns.LastPageNumber = frmFormat.getLastPage

@@ -49,6 +49,8 @@ Public Class WorkspaceForm
             If Not ActiveActionList(i) Is Nothing Then
                 listviewitem = New ListViewItem(ActiveActionList(i).DisplayName)
                 listviewitem.SubItems.Add(ActiveActionList(i).FileName)
+                ' The item keeps its action's array index, since Nothing entries get no row.
+                listviewitem.Tag = i
                 ' Custom is tested first, so a Custom file shows the wrench whatever its action.
                 ' An unmatched action keeps ImageIndex -1 and shows no icon.
                 If ActiveActionList(i).FileType = "Custom" Then
@@ -143,9 +145,7 @@ Public Class WorkspaceForm
             ' Every selected item is opened in turn; each viewer is modal, so the next one opens
             ' only after the previous viewer is closed.
             For Each selectedItem In listView1.SelectedItems
-                itemIndex = selectedItem.Index
-                ' The list position is used as the array index, which matches only while
-                ' rebuildList has skipped no Nothing entry ahead of this item.
+                itemIndex = selectedItem.Tag
                 If ActiveActionList(itemIndex).FileType = "Crystal Report" Then
                     Dim viewSelectedRecordWindow As New ViewerForm(itemIndex, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBList)
                     viewSelectedRecordWindow.ShowDialog()
