@@ -4,7 +4,9 @@ Imports Selroro.Common
 
 ''' <summary>
 ''' N1 to N9: the designer's main window, wizard, parameter dialogs and scheduler, used through the
-''' default instances by which the program's forms reach each other.
+''' default instances by which the program's forms reach each other. The test runner's own
+''' arguments reach the window's start as a solution to open, so each window first says it cannot
+''' open it.
 ''' </summary>
 <Collection("registry")>
 Public Class NordaLixTests
@@ -14,8 +16,10 @@ Public Class NordaLixTests
     Private ReadOnly main As MainForm = CType(Ui.DefaultForm(GetType(MainForm), "MainForm"), MainForm)
 
     Public Sub New()
-        File.WriteAllLines(report, {"TITLE Sales", "PARAMETER Region|Which region?|discrete|multiple", _
-            "PARAMETER Period|Which dates?|range|single", "TABLE Orders|SalesDB", "ROW North;1200.00"})
+        ' The subreport's parameter comes first, ahead of the three of the main report.
+        File.WriteAllLines(report, {"TITLE Sales", "PARAMETER Reason|Why returned?|discrete|single|Returns", _
+            "PARAMETER Region|Which region?|discrete|multiple", "PARAMETER Period|Which dates?|range|single", _
+            "PARAMETER Customer|Which customer?|discrete|single", "TABLE Orders|SalesDB", "ROW North;1200.00"})
     End Sub
 
     Private Function Form(ByVal name As String) As Form
@@ -53,7 +57,7 @@ Public Class NordaLixTests
         Click(wizard, "bttnNext")
         Ui.Find(Of RadioButton)(wizard, "opParameterSpecified").Checked = True
         Dim available As ListBox = Ui.Find(Of ListBox)(wizard, "lstAvailParameters")
-        Assert.True(Ui.WaitFor(Function() available.Items.Count = 2))
+        Assert.True(Ui.WaitFor(Function() available.Items.Count = 3))
         available.SelectedItem = name
         Click(wizard, "bttnParamAdd")
     End Sub
@@ -226,5 +230,83 @@ Public Class NordaLixTests
                      End Sub)
         Assert.Equal("North,South", kept)
         Assert.Equal({"North", "South"}, shownAgain)
+    End Sub
+
+    <Fact>
+    Public Sub CancelAtTheUnsavedChangesPromptKeepsTheSolution()
+        ui.Answer = DialogResult.Cancel
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         main.putActionList({Sample.Action(0, report, "Save")})
+                         main.rebuildList()
+                         Tool("bttnNew")
+                         Assert.Equal({"Action 0"}, Listed())
+                         Tool("bttnOpen")
+                         main.Close()
+                         Assert.Equal({"Action 0"}, Listed())
+                         Assert.False(main.IsDisposed)
+                         ui.Answer = DialogResult.No
+                     End Sub)
+        Assert.Contains("The solution file has changed.  Do you want to save the changes?", ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub DebugFileIsWrittenAndSaveKeepsTheSolutionsPath()
+        Dim solution As String = Path.Combine(folder, "debug.rrd"), debug As String = Path.Combine(folder, "debug.txt")
+        ui.FileName = solution
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         main.putActionList({Sample.Action(0, report, "Save")})
+                         Tool("bttnSave")
+                         ui.FileName = debug
+                         Ui.Handle(main, "bttnHelpDebug_Click")
+                         main.putActionList({Sample.Action(0, report, "Print")})
+                         Tool("bttnSave")
+                         Assert.Equal("NordaLix - " & solution, main.Text)
+                     End Sub)
+        Assert.StartsWith("actionList", File.ReadAllText(debug))
+        Assert.Equal("Print", Sample.Read(solution).Actions(0).Action)
+    End Sub
+
+    ''' <summary>Fills the wizard's per-database logins of an edited action, as its grid shows them, and returns what is kept.</summary>
+    Private Function EditLogins(ByVal saved() As MultiDbAuthentication, ByVal ParamArray users() As String) As String()
+        Dim kept As String() = Nothing
+        ui.Answer = DialogResult.No
+        ui.Run(main, Sub()
+                         Tool("bttnNew")
+                         main.putActionList({Sample.Action(0, report, "Save")})
+                         main.putMultiDBAuthList(saved)
+                         main.rebuildList()
+                         Ui.Find(Of ListView)(main, "listView1").Items(0).Selected = True
+                         Click(main, "bttnEditAction")
+                         Dim wizard As WizardForm = CType(Form("WizardForm"), WizardForm)
+                         Dim tabs As TabControl = Ui.Find(Of TabControl)(wizard, "tcWizard")
+                         tabs.SelectedIndex = 2
+                         Dim names As New Microsoft.VisualBasic.Collection
+                         For Each name As String In {"SalesDB", "ReturnsDB", "CrmDB"}
+                             names.Add(name)
+                         Next
+                         wizard.rebuildMultiDBAuthList(names)
+                         For i As Integer = 0 To users.Length - 1
+                             Ui.Find(Of DataGridView)(wizard, "grdMultiDb").Rows(i).Cells(1).Value = users(i)
+                         Next
+                         Click(wizard, "bttnNext")
+                         tabs.SelectedIndex = 5
+                         Click(wizard, "bttnNext")
+                         kept = CType(main.getMultiDBAuthList(), MultiDbAuthentication()).Select(Function(l) l.actionID & ":" & l.DatabaseName & ":" & l.DatabaseUser).ToArray()
+                     End Sub)
+        Return kept
+    End Function
+
+    <Fact>
+    Public Sub PerDatabaseLoginsOfAnotherActionAreKept()
+        Assert.Equal({"1:SalesDB:other", "0:SalesDB:sales", "0:ReturnsDB:returns", "0:CrmDB:crm"}, _
+                     EditLogins({New MultiDbAuthentication(1, "SalesDB", "other", "")}, "sales", "returns", "crm"))
+    End Sub
+
+    <Fact>
+    Public Sub PerDatabaseLoginsAreUpdatedThenAdded()
+        Assert.Equal({"0:SalesDB:sales", "0:ReturnsDB:returns", "0:CrmDB:crm"}, _
+                     EditLogins({New MultiDbAuthentication(0, "SalesDB", "old", "")}, "sales", "returns", "crm"))
     End Sub
 End Class

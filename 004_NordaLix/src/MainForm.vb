@@ -134,8 +134,12 @@ Public Class MainForm
         Next columnHeader
     End Sub
 
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Cancel at the save prompt keeps the window open.
+        e.Cancel = Not CheckUnsavedChanges()
+    End Sub
+
     Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        CheckUnsavedChanges()
         Me.Dispose()
     End Sub
 
@@ -186,10 +190,11 @@ Public Class MainForm
                 readSolution(file, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
             Catch ex As Exception
                 ' A wrong password surfaces as a padding failure from .NET symmetric decryption,
-                ' so only that message becomes "Invalid password." Any other failure returns
-                ' without a message.
+                ' so only that message becomes "Invalid password."
                 If ex.Message = "Padding is invalid and cannot be removed." Then
                     MsgBox("Invalid password.", MsgBoxStyle.Critical)
+                Else
+                    MsgBox("Unable to open solution file.  " & ex.Message, MsgBoxStyle.Critical)
                 End If
                 Exit Sub
             End Try
@@ -363,7 +368,7 @@ Public Class MainForm
         ' GetUpperBound(0) still run once and skip that slot.
         Dim tempAction(0) As actionList
         Dim tempParam(0) As parameterList
-        CheckUnsavedChanges()
+        If Not CheckUnsavedChanges() Then Exit Sub
         putActionList(tempAction)
         putParameterList(tempParam)
         rebuildList()
@@ -396,7 +401,7 @@ Public Class MainForm
         Dim openFileDialog As OpenFileDialog
         Dim fileChosen As Integer
 
-        CheckUnsavedChanges()
+        If Not CheckUnsavedChanges() Then Exit Sub
 
         openFileDialog = New OpenFileDialog
         openFileDialog.Filter = "RRD Files|*.rrd"
@@ -407,6 +412,8 @@ Public Class MainForm
             Catch ex As Exception
                 If ex.Message = "Padding is invalid and cannot be removed." Then
                     MsgBox("Invalid password.", MsgBoxStyle.Critical)
+                Else
+                    MsgBox("Unable to open solution file.  " & ex.Message, MsgBoxStyle.Critical)
                 End If
                 Exit Sub
             End Try
@@ -453,7 +460,10 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub CheckUnsavedChanges()
+    ''' <summary>
+    ''' False when the user cancels at the prompt, so the caller stops.
+    ''' </summary>
+    Private Function CheckUnsavedChanges() As Boolean
         If unsavedChanges = True Then
             ' Yes saves through saveFile, which asks for a file name when the solution has no path
             ' yet.
@@ -463,10 +473,11 @@ Public Class MainForm
                 Case MsgBoxResult.No
                     'Do nothing.
                 Case MsgBoxResult.Cancel
-                    Exit Sub
+                    Return False
             End Select
         End If
-    End Sub
+        Return True
+    End Function
 
     Private Sub saveFile()
         Dim saveFileDialog As SaveFileDialog
@@ -917,7 +928,6 @@ Public Class MainForm
 
         If saveFileDialog.ShowDialog = DialogResult.OK Then
             writeDebugUnload(ActiveActionList, ActiveParameterList, saveFileDialog.FileName)
-            currentFilePath = saveFileDialog.FileName
         End If
     End Sub
 

@@ -94,9 +94,17 @@ Public Class ParameterDiscreteForm
     End Sub
 
     ''' <summary>
+    ''' The menu may also open from the keyboard, so the box and caret are taken each time it opens.
+    ''' </summary>
+    Private Sub contextInsertVariables_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles contextInsertVariables.Opening
+        ContextTarget = contextInsertVariables.SourceControl
+        ContextPosition = ContextTarget.SelectionStart
+    End Sub
+
+    ''' <summary>
     ''' Splices a placeholder token into the target's text at ContextPosition and moves the caret
-    ''' just past it. It requires a prior right-button MouseUp on the text box. ContextPosition must
-    ''' lie between 0 and the text length, or Substring throws.
+    ''' just past it. The target and ContextPosition are recorded when the menu opens, so the
+    ''' position lies within the text.
     ''' </summary>
     Private Sub insertVariable(ByVal variableName As String)
         ' Example: with text "AB", ContextPosition 1 and "%ID%", the result is "A%ID%B". Selected

@@ -100,8 +100,8 @@ Partial Public Class ParameterDiscreteMultipleForm
     End Sub
 
     ''' <summary>
-    ''' ContextTarget and ContextPosition must be set first. Only a right-button MouseUp on the
-    ''' value box sets them.
+    ''' ContextTarget and ContextPosition are set when the menu opens, and by a right-button MouseUp
+    ''' on the value box.
     ''' </summary>
     Private Sub insertVariable(ByVal variableName As String)
         ' The placeholder is inserted at the caret position recorded on right-click, and any
@@ -120,6 +120,14 @@ Partial Public Class ParameterDiscreteMultipleForm
             ContextTarget = txtParameterValue
             ContextPosition = txtParameterValue.SelectionStart
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The menu may also open from the keyboard, so the box and caret are taken each time it opens.
+    ''' </summary>
+    Private Sub contextInsertVariables_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles contextInsertVariables.Opening
+        ContextTarget = contextInsertVariables.SourceControl
+        ContextPosition = ContextTarget.SelectionStart
     End Sub
 
     ''' <summary>

@@ -88,13 +88,19 @@ Partial Public Class ParameterRangeForm
 
     End Sub
 
+    ''' <summary>
+    ''' The menu may also open from the keyboard, so the box and caret are taken each time it opens.
+    ''' </summary>
+    Private Sub contextInsertVariables_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles contextInsertVariables.Opening
+        ContextTarget = contextInsertVariables.SourceControl
+        ContextPosition = ContextTarget.SelectionStart
+    End Sub
+
 
 
     ''' <summary>
-    ''' Inserts a placeholder into the box that was last right-clicked, at the caret position
-    ''' recorded then. ContextTarget and ContextPosition must both come from that right-click. If no
-    ''' box has been right-clicked yet, or the text has since become shorter than ContextPosition,
-    ''' the line below throws.
+    ''' Inserts a placeholder into the box the menu was opened on, at the caret position recorded
+    ''' when it opened.
     ''' </summary>
     Private Sub insertVariable(ByVal variableName As String)
 
@@ -102,8 +108,7 @@ Partial Public Class ParameterRangeForm
         ' Example: with text "AB", position 1 and "%ID%", the result is "A%ID%B". Selected text
         ' stays and is not replaced, because only SelectionStart was recorded.
         ContextTarget.Text = ContextTarget.Text.Substring(0, ContextPosition) + variableName + ContextTarget.Text.Substring(ContextPosition)
-        ' Puts the caret just after the inserted token, at 1 + 4 = 5 in the example above. A
-        ' second insert from the same right-click still uses the old ContextPosition.
+        ' Puts the caret just after the inserted token, at 1 + 4 = 5 in the example above.
         ContextTarget.SelectionStart = ContextPosition + variableName.Length
 
     End Sub

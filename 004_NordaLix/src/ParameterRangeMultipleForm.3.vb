@@ -120,11 +120,18 @@ Partial Public Class ParameterRangeMultipleForm
         End If
     End Sub
 
+    ''' <summary>
+    ''' The menu may also open from the keyboard, so the box and caret are taken each time it opens.
+    ''' </summary>
+    Private Sub contextInsertVariables_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles contextInsertVariables.Opening
+        ContextTarget = contextInsertVariables.SourceControl
+        ContextPosition = ContextTarget.SelectionStart
+    End Sub
+
     Private Sub insertVariable(ByVal variableName As String)
 
-        ' ContextPosition must still be within the text, so Substring fails if the box was
-        ' shortened after the right-click. For example, "AB" at position 1 with "%ID%" gives
-        ' "A%ID%B" and the caret at 5.
+        ' ContextPosition is taken when the menu opens, so it lies within the text. For example,
+        ' "AB" at position 1 with "%ID%" gives "A%ID%B" and the caret at 5.
         ContextTarget.Text = ((ContextTarget.Text.Substring(0, ContextPosition)) + variableName) + ContextTarget.Text.Substring(ContextPosition)
         ' The caret goes after the inserted token so that several tokens can be chained in a row.
         ContextTarget.SelectionStart = ContextPosition + variableName.Length

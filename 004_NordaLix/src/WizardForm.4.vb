@@ -46,7 +46,11 @@ Partial Public Class WizardForm
         ' The report is loaded before any temp copy is deleted, so the document is already in
         ' memory when its file goes away.
         Dim crpt As ReportDocument = New ReportDocument
-        crpt.Load(reportFile)
+        ' A report that fails to load stays not loaded, which the check below reports.
+        Try
+            crpt.Load(reportFile)
+        Catch ex As Exception
+        End Try
         Try
             ' Only a file ending in "tmp" that sits directly in the system temp folder is deleted.
             ' GetTempPath ends with a backslash, so one is appended to the directory name before
@@ -85,11 +89,7 @@ Partial Public Class WizardForm
                         j = TempParameterList.GetUpperBound(0) + 1
                     Else
                         'there are no parameters in the list
-                        If i > 0 Then
-                            j += 1
-                        Else
-                            j = 0
-                        End If
+                        j = 0
                     End If
                     ' k counts entries already stored for this parameter name and action. Any
                     ' match means the entry is updated, not appended, so reloading a report does
@@ -182,7 +182,11 @@ Partial Public Class WizardForm
         End If
 
         Dim crpt As ReportDocument = New ReportDocument
-        crpt.Load(reportFile)
+        ' A report that fails to load stays not loaded, which the check below reports.
+        Try
+            crpt.Load(reportFile)
+        Catch ex As Exception
+        End Try
         Try
             If reportFile.EndsWith("tmp") Then
                 If Path.GetDirectoryName(reportFile) & "\" = System.IO.Path.GetTempPath() Then

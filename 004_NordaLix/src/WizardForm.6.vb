@@ -126,7 +126,8 @@ Partial Public Class WizardForm
                 ' password in cell 2. Rows with an empty user are skipped and stored nowhere.
                 For i = 0 To grdMultiDb.Rows.Count - 1
                     If grdMultiDb.Rows.Item(i).Cells(1).Value <> "" Then
-                        If iUB = 0 Then
+                        ' An empty list is one Nothing slot, which the first sign-in fills.
+                        If TempMultiDBAuthList(0) Is Nothing Then
                             TempMultiDBAuthList(iUB) = _
                                 New MultiDbAuthentication(TempActionList(iRecordNumber).ID, grdMultiDb.Rows.Item(i).Cells(0).Value, _
                                 grdMultiDb.Rows.Item(i).Cells(1).Value, grdMultiDb.Rows.Item(i).Cells(2).Value)
@@ -145,13 +146,13 @@ Partial Public Class WizardForm
 
                             If Not bFound Then
                                 ReDim Preserve TempMultiDBAuthList(iUB + 1)
+                                iUB = iUB + 1
                                 TempMultiDBAuthList(TempMultiDBAuthList.GetUpperBound(0)) = _
                                     New MultiDbAuthentication(TempActionList(iRecordNumber).ID, grdMultiDb.Rows.Item(i).Cells(0).Value, _
                                     grdMultiDb.Rows.Item(i).Cells(1).Value, grdMultiDb.Rows.Item(i).Cells(2).Value)
                             End If
 
                         End If
-                        iUB = iUB + 1
                     End If
                 Next
 

@@ -28,13 +28,11 @@ Partial Public Class WizardForm
         ' (Free Version)". Any other returned text enables them. The item text must match the
         ' entry added in buildSaveAttachmentFormatList exactly, and SelectedItem must not be
         ' Nothing when this runs. `And` evaluates both sides, so the license is queried on every
-        ' selection change. The password boxes are set here without looking at
-        ' cbSaveEncryptPDF.Checked. Their state therefore follows whichever of this handler and
-        ' cbSaveEncryptPDF_CheckedChanged ran last.
+        ' selection change. The password boxes are enabled only while cbSaveEncryptPDF is checked.
         If cmbSaveFormat.SelectedItem.ToString() = "Adobe Acrobat (PDF)" And licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
             cbSaveEncryptPDF.Enabled = True
-            txtSavePassword.Enabled = True
-            txtSaveConfirmPassword.Enabled = True
+            txtSavePassword.Enabled = cbSaveEncryptPDF.Checked
+            txtSaveConfirmPassword.Enabled = cbSaveEncryptPDF.Checked
         Else
             cbSaveEncryptPDF.Enabled = False
             txtSavePassword.Enabled = False
@@ -54,11 +52,11 @@ Partial Public Class WizardForm
         ' The same rule applies to the e-mail attachment: PDF format plus any license string other
         ' than "Selroro (Free Version)". The text must match the entry in
         ' buildEmailAttachmentFormatList, and SelectedItem must not be Nothing. The password boxes
-        ' are set without reading cbPDFEncrypt.Checked, so the last handler to run wins.
+        ' are enabled only while cbPDFEncrypt is checked.
         If cmbEmailFormat.SelectedItem.ToString() = "Adobe Acrobat (PDF)" And licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
             cbPDFEncrypt.Enabled = True
-            txtPDFPassword.Enabled = True
-            txtPDFConfirmPassword.Enabled = True
+            txtPDFPassword.Enabled = cbPDFEncrypt.Checked
+            txtPDFConfirmPassword.Enabled = cbPDFEncrypt.Checked
         Else
             cbPDFEncrypt.Enabled = False
             txtPDFPassword.Enabled = False
@@ -111,9 +109,9 @@ Partial Public Class WizardForm
 
     Private Sub txtSaveFileName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSaveFileName.TextChanged
 
-        ' This only ever enables the checkbox. Clearing the name leaves it as it was. A later
-        ' format change may still disable it for a non-PDF format or the free license.
-        If txtSaveFileName.Text.Trim.Length > 0 Then
+        ' This only ever enables the checkbox, and only for the PDF format outside the free license.
+        ' Clearing the name leaves it as it was.
+        If txtSaveFileName.Text.Trim.Length > 0 And cmbSaveFormat.Text = "Adobe Acrobat (PDF)" And licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
             cbSaveEncryptPDF.Enabled = True
         End If
 

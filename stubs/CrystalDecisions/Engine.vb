@@ -3,7 +3,7 @@
 '
 ' A report file is plain text, one item a line (blank lines and lines starting with # are skipped):
 '   TITLE <text>
-'   PARAMETER <name>|<prompt>|discrete or range|single or multiple
+'   PARAMETER <name>|<prompt>|discrete or range|single or multiple[|<subreport>]
 '   TABLE <table>|<database>
 '   SUBREPORT <subreport>|<table>|<database>    a subreport and one of its tables
 '   ROW <text>                                  a data row; a report without rows has no records
@@ -44,7 +44,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
                     Case "PARAMETER"
                         ParameterFields.Add(New ParameterField With {.Name = values(0), .PromptText = values(1), _
                             .PromptingType = If(values(2) = "range", DiscreteOrRangeKind.RangeValue, DiscreteOrRangeKind.DiscreteValue), _
-                            .EnableAllowMultipleValue = values(3) = "multiple"})
+                            .EnableAllowMultipleValue = values(3) = "multiple", .ReportName = If(values.Length > 4, values(4), "")})
                     Case "TABLE"
                         Database.Tables.Add(New Table(values(0), values(1)))
                     Case "SUBREPORT"
