@@ -1048,4 +1048,56 @@ Partial Class ParameterRangeMultipleForm
 
     End Sub
 
+
+    Friend WithEvents VMSalesRMANewCustOrderID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesRMAOrigCustOrderID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesRMAPacklistID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesRMAID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShippingEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesSHPOrderID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesSHPPacklistID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMSalesSHPSalesRep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents INventorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InterBranchTransferEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryIBTID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InterBranchTransferReceiptEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryIBTReceiptIBTID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryIBTReceiptShipperID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryIBTReceiptReceiverID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InterBranchTransferShippingEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryIBTShippingIBTID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryIBTShippingPacklistID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PartMaintenanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryPMCommodityCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryPMID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMInventoryPMProductCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PurchasingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PurchaseOrderEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingPOOrderID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingPOVendorID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PurchaseReceiptEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingRCOrderID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingRCReceiverID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PurchaseRequisitionEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingPRBuyer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingPRRequisitionID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingPRVendorID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VendorMaintenanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMPurchasingVMID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EngMfgToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EngineeringChangeNoticeEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgECOECID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EstimatingWindowToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgEstimatingCustomerID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgEstimatingQuoteID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgEstimatingSalesRepID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LaborTicketEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTEEmployeeID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTEDepartmentID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTEIndirectID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTEWOOprSeqNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTEResourceID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTETransactionDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTETransactionID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VMEngMfgLTEWOBaseID As System.Windows.Forms.ToolStripMenuItem
 End Class

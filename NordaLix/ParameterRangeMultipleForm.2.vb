@@ -1,4 +1,0 @@
-Partial Public Class ParameterRangeMultipleForm
-    Inherits System.Windows.Forms.Form
-
-End Class
