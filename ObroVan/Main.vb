@@ -28,14 +28,14 @@ Public Class Main
         If quiet Then
             ' In quiet mode, a template that does not end in rrd exits without doing anything.
             If template.EndsWith("rrd") Then
-                Dim l As New ObroVan_Console
-                l.Execute(template, outputFile)
+                Dim quietRun As New ObroVan_Console
+                quietRun.Execute(template, outputFile)
             End If
 
         Else
 
-            Dim pF As New ProgressForm
-            pF.ShowDialog()
+            Dim progress As New ProgressForm
+            progress.ShowDialog()
         End If
 
 

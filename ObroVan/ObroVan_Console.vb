@@ -22,48 +22,43 @@ Public Class ObroVan_Console
     ''' Returns the live array, not a copy.
     ''' </summary>
     Public Function getActionList() As Array
-        Dim rtnList As Array = ActiveActionList
-        Return rtnList
+        Return ActiveActionList
     End Function
 
     Public Function getParameterList() As Array
-        Dim rtnList As Array = ActiveParameterList
-        Return rtnList
+        Return ActiveParameterList
     End Function
 
     Public Function getCurrentAction() As Integer
-        Dim rtnValue As Integer = iRecordNumber
-        Return rtnValue
+        Return iRecordNumber
     End Function
 
     Public Sub Execute(ByVal filename As String, ByVal replace_value As String)
-        Dim blnEmailPlaceholder As Boolean = False
-        Dim bln_audit_logs As Boolean = True
+        Dim blnKeepSavedData As Boolean = True
 
         If systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData") <> "" And licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
-            bln_audit_logs = CBool(systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData"))
+            blnKeepSavedData = CBool(systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData"))
         End If
 
         ' Slot 0 stays Nothing until a job is read, so a second call on an already loaded instance
         ' does nothing.
         If Not ActiveActionList(0) Is Nothing Then
         ElseIf System.Environment.GetCommandLineArgs().GetUpperBound(0) > 0 Then
-            Dim audit_key = ""
+            Dim tokenValue = ""
             ' Free-version licences always get an empty replacement value.
             If replace_value <> "" Then
                 If licenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
-                    audit_key = replace_value
+                    tokenValue = replace_value
                 End If
             End If
-            Dim _filename As String = ""
 
             'Open Solution
 
             Try
                 fileIO.readSolution(filename, ActiveActionList, ActiveParameterList, _
                                     ActiveSettingsList, ActiveMultiDBAuthList)
-                fileIO.replaceVariables(ActiveActionList, audit_key)
-                fileIO.replaceVariables_Parameters(ActiveParameterList, audit_key)
+                fileIO.replaceVariables(ActiveActionList, tokenValue)
+                fileIO.replaceVariables_Parameters(ActiveParameterList, tokenValue)
 
                 Dim i As Integer
                 ' Every action and setting is checked before any report runs, so one View action

@@ -27,10 +27,10 @@ Public Class ProgressForm
         Me.BringToFront()
 
         'Process RRD and Normal Report Files
-        Dim bSaveReport As Boolean = False
-        Dim KeepExisitingData As Boolean = True
+        Dim bReportOpened As Boolean = False
+        Dim KeepExistingData As Boolean = True
         If Len(Selroro.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")) <> 0 And Selroro.Common.LicenseFunctions.getLicensedVersion() <> "Selroro (Free Version)" Then
-            KeepExisitingData = Selroro.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")
+            KeepExistingData = Selroro.Common.SystemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "ViewRptKeepSavedData")
         End If
         If IsNothing(ActiveActionList(0)) = False Then
             lblProcessingFile.Text = "Processing current RRD file"
@@ -46,12 +46,12 @@ Public Class ProgressForm
                     ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
                     ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
                     ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
-                    ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                    ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "", KeepExistingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                     Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                     Me.Hide()
                     Me.Refresh()
-                    Dim iResult As DialogResult = oform.ShowDialog()
-                    bSaveReport = True
+                    oform.ShowDialog()
+                    bReportOpened = True
                     Me.Close()
                 ElseIf sFileName.EndsWith("ert", StringComparison.OrdinalIgnoreCase) = True Then
                     Me.Visible = True
@@ -60,20 +60,20 @@ Public Class ProgressForm
                     ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
                     ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
                     ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
-                    ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                    ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExistingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                     Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                     Me.Hide()
                     Me.Refresh()
-                    Dim iResult As DialogResult = oform.ShowDialog()
-                    bSaveReport = True
+                    oform.ShowDialog()
+                    bReportOpened = True
                     Me.Close()
                 End If
 
-                If bSaveReport = False Then
-                    Dim sConfirm As String = ""
+                If bReportOpened = False Then
+                    Dim sTokenValue As String = ""
                     If System.Environment.GetCommandLineArgs.GetUpperBound(0) > 1 Then
                         If Not Selroro.Common.LicenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
-                            sConfirm = System.Environment.GetCommandLineArgs(2)
+                            sTokenValue = System.Environment.GetCommandLineArgs(2)
                         End If
                     End If
 
@@ -88,8 +88,8 @@ Public Class ProgressForm
                         End
                     End Try
 
-                    Selroro.Common.fileIO.replaceVariables(ActiveActionList, sConfirm)
-                    Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, sConfirm)
+                    Selroro.Common.fileIO.replaceVariables(ActiveActionList, sTokenValue)
+                    Selroro.Common.fileIO.replaceVariables_Parameters(ActiveParameterList, sTokenValue)
                 End If
 
             Else
@@ -112,12 +112,12 @@ Public Class ProgressForm
                         ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
                         ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
                         ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
-                        ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Crystal Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                        ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Crystal Report", KeepExistingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                         Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                         Me.Hide()
                         Me.Refresh()
-                        Dim iResult As DialogResult = oform.ShowDialog()
-                        bSaveReport = True
+                        oform.ShowDialog()
+                        bReportOpened = True
                         Me.Close()
 
                     ElseIf sFileName.EndsWith("ert", StringComparison.OrdinalIgnoreCase) = True Then
@@ -128,16 +128,16 @@ Public Class ProgressForm
                         ActiveEmailOptionList(0) = New Selroro.Common.emailOptionList("", "", "", "", "", "", "", "", 25, False, "", "", "", False, "", True, False)
                         ActiveSaveOptionList(0) = New Selroro.Common.saveOptionList("", "", "", "", True)
                         ActivePrintOptionList(0) = New Selroro.Common.printOptionList("", "Portrait", True)
-                        ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExisitingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
+                        ActiveActionList(iRecordNumber) = New Selroro.Common.actionList(0, sFileName, sFileName, "Encrypted Report", KeepExistingData, False, "", "", "", "", False, False, "ViewDirect", ActiveViewerOptionList(0), ActiveEmailOptionList(0), ActiveSaveOptionList(0), ActivePrintOptionList(0), False, "", "")
                         Dim oform As New ViewerForm(0, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                         Me.Hide()
                         Me.Refresh()
-                        Dim iResult As DialogResult = oform.ShowDialog()
-                        bSaveReport = True
+                        oform.ShowDialog()
+                        bReportOpened = True
                         Me.Close()
 
                     End If
-                    If bSaveReport = False Then
+                    If bReportOpened = False Then
                         Try
                             Selroro.Common.fileIO.readSolution(oOpenFileDialog.FileName, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                         Catch ex As Exception
@@ -158,7 +158,7 @@ Public Class ProgressForm
                 End If
             End If
         End If
-        If bSaveReport = False Then
+        If bReportOpened = False Then
             If ActiveSettingsList(0).workspaceMode = True Or ActiveSettingsList(0).workspaceModeDetails = True Or ActiveSettingsList(0).workspaceModeLargeIcons = True Or ActiveSettingsList(0).workspaceModeSmallIcons = True Then
                 Dim oform As New WorkspaceForm(ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                 Me.Hide()
@@ -211,7 +211,7 @@ Public Class ProgressForm
                         Case "View"
                             Dim oform As New ViewerForm(iRecordNumber, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                             Me.Hide()
-                            Dim iResult As DialogResult = oform.ShowDialog()
+                            oform.ShowDialog()
                             Me.Show()
                         Case "E-mail"
                             Me.threadRunReport.RunWorkerAsync("E-mail")
@@ -238,7 +238,7 @@ Public Class ProgressForm
                         Case "View"
                             Dim oform As New ViewerForm(iRecordNumber, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                             Me.Hide()
-                            Dim iResult As DialogResult = oform.ShowDialog()
+                            oform.ShowDialog()
                             Me.Show()
                         Case "E-mail"
                             Me.threadRunReport.RunWorkerAsync("E-mail")

@@ -68,11 +68,11 @@ Public Class ViewerForm
         Else
             Me.SplitContainer1.Panel2Collapsed = False
             Try
-                Dim localhostName As String = "www.vendor.example"
+                Dim adHostName As String = "www.vendor.example"
                 ' The lookup works as a reachability check. If the name does not resolve, the
                 ' exception skips Navigate and the panel stays visible but empty.
-                Dim localhost As IPHostEntry = Dns.GetHostEntry(localhostName)
-                Me.webAdPanel.Navigate("http://" + localhostName + "/banners.html")
+                Dns.GetHostEntry(adHostName)
+                Me.webAdPanel.Navigate("http://" + adHostName + "/banners.html")
 
             Catch ex As Exception
 
@@ -183,7 +183,7 @@ Public Class ViewerForm
 
             ' Asking for the last page number makes the engine format the whole report. The number
             ' itself is not kept, and any failure here is ignored.
-            Dim pcount As Integer = crReport.FormatEngine.GetLastPageNumber(New CrystalDecisions.Shared.ReportPageRequestContext)
+            crReport.FormatEngine.GetLastPageNumber(New CrystalDecisions.Shared.ReportPageRequestContext)
 
         Catch ex As Exception
 
@@ -294,11 +294,11 @@ Public Class ViewerForm
                         With objFmtOpts
                             ' The cast reaches the page-range members declared on
                             ' PdfRtfWordFormatOptions.
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).FirstPageNumber = readFormatsConfigFile("EditableRTF", "FirstPageNumber", "1")
+                            .FirstPageNumber = readFormatsConfigFile("EditableRTF", "FirstPageNumber", "1")
                             .InsertPageBreaks = readFormatsConfigFile("EditableRTF", "InsertPageBreaks", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).LastPageNumber = readFormatsConfigFile("EditableRTF", "LastPageNumber", "999")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).PrintOnLoad = readFormatsConfigFile("EditableRTF", "PrintOnLoad", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).UsePageRange = readFormatsConfigFile("EditableRTF", "UsePageRange", "False")
+                            .LastPageNumber = readFormatsConfigFile("EditableRTF", "LastPageNumber", "999")
+                            .PrintOnLoad = readFormatsConfigFile("EditableRTF", "PrintOnLoad", "False")
+                            .UsePageRange = readFormatsConfigFile("EditableRTF", "UsePageRange", "False")
                         End With
                         objCrExportOptions.ExportFormatOptions = objFmtOpts
 
@@ -388,21 +388,21 @@ Public Class ViewerForm
                         Dim objFmtOpts As PdfFormatOptions = ExportOptions.CreatePdfFormatOptions()
                         With objFmtOpts
                             .CreateBookmarksFromGroupTree = readFormatsConfigFile("PortableDocFormat", "CreateBookmarksFromGroupTree", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).FirstPageNumber = readFormatsConfigFile("PortableDocFormat", "FirstPageNumber", "1")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).LastPageNumber = readFormatsConfigFile("PortableDocFormat", "LastPageNumber", "999")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).PrintOnLoad = readFormatsConfigFile("PortableDocFormat", "PrintOnLoad", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).UsePageRange = readFormatsConfigFile("PortableDocFormat", "UsePageRange", "False")
+                            .FirstPageNumber = readFormatsConfigFile("PortableDocFormat", "FirstPageNumber", "1")
+                            .LastPageNumber = readFormatsConfigFile("PortableDocFormat", "LastPageNumber", "999")
+                            .PrintOnLoad = readFormatsConfigFile("PortableDocFormat", "PrintOnLoad", "False")
+                            .UsePageRange = readFormatsConfigFile("PortableDocFormat", "UsePageRange", "False")
                         End With
                         objCrExportOptions.ExportFormatOptions = objFmtOpts
 
                     Case "RichText"
                         Dim objFmtOpts As EditableRTFExportFormatOptions = New EditableRTFExportFormatOptions()
                         With objFmtOpts
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).FirstPageNumber = readFormatsConfigFile("RichText", "FirstPageNumber", "1")
+                            .FirstPageNumber = readFormatsConfigFile("RichText", "FirstPageNumber", "1")
                             .InsertPageBreaks = readFormatsConfigFile("RichText", "InsertPageBreaks", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).LastPageNumber = readFormatsConfigFile("RichText", "LastPageNumber", "999")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).PrintOnLoad = readFormatsConfigFile("RichText", "PrintOnLoad", "False")
-                            DirectCast(objFmtOpts, PdfRtfWordFormatOptions).UsePageRange = readFormatsConfigFile("RichText", "UsePageRange", "False")
+                            .LastPageNumber = readFormatsConfigFile("RichText", "LastPageNumber", "999")
+                            .PrintOnLoad = readFormatsConfigFile("RichText", "PrintOnLoad", "False")
+                            .UsePageRange = readFormatsConfigFile("RichText", "UsePageRange", "False")
                         End With
                         objCrExportOptions.ExportFormatOptions = objFmtOpts
 
