@@ -98,31 +98,31 @@ Public Class ScheduleForm
                             ' Each checked day adds its own bit, and each bit is added at most
                             ' once, so the sum works as a bitwise Or. Sunday is 1, Monday 2, up to
                             ' Saturday 64. Monday plus Friday gives 2 + 32 = 34.
-                            DayFlags += 2
+                            DayFlags += Trigger.Days.Monday
                         End If
 
                         If cbWeeklyTuesday.Checked Then
-                            DayFlags += 4
+                            DayFlags += Trigger.Days.Tuesday
                         End If
 
                         If cbWeeklyWednesday.Checked Then
-                            DayFlags += 8
+                            DayFlags += Trigger.Days.Wednesday
                         End If
 
                         If cbWeeklyThursday.Checked Then
-                            DayFlags += 16
+                            DayFlags += Trigger.Days.Thursday
                         End If
 
                         If cbWeeklyFriday.Checked Then
-                            DayFlags += 32
+                            DayFlags += Trigger.Days.Friday
                         End If
 
                         If cbWeeklySaturday.Checked Then
-                            DayFlags += 64
+                            DayFlags += Trigger.Days.Saturday
                         End If
 
                         If cbWeeklySunday.Checked Then
-                            DayFlags += 1
+                            DayFlags += Trigger.Days.Sunday
                         End If
 
                         'create the actual trigger
@@ -138,51 +138,51 @@ Public Class ScheduleForm
                         If chkMonthlyJan.Checked Then
                             ' Months are bits from January = 1 to December = 2048. All twelve
                             ' checked, as the designer sets them, gives 4095.
-                            MonthsFlags += 1
+                            MonthsFlags += Trigger.Months.January
                         End If
 
                         If chkMonthlyFeb.Checked Then
-                            MonthsFlags += 2
+                            MonthsFlags += Trigger.Months.February
                         End If
 
                         If chkMonthlyMar.Checked Then
-                            MonthsFlags += 4
+                            MonthsFlags += Trigger.Months.March
                         End If
 
                         If chkMonthlyApr.Checked Then
-                            MonthsFlags += 8
+                            MonthsFlags += Trigger.Months.April
                         End If
 
                         If chkMonthlyMay.Checked Then
-                            MonthsFlags += 16
+                            MonthsFlags += Trigger.Months.May
                         End If
 
                         If chkMonthlyJun.Checked Then
-                            MonthsFlags += 32
+                            MonthsFlags += Trigger.Months.June
                         End If
 
                         If chkMonthlyJul.Checked Then
-                            MonthsFlags += 64
+                            MonthsFlags += Trigger.Months.July
                         End If
 
                         If chkMonthlyAug.Checked Then
-                            MonthsFlags += 128
+                            MonthsFlags += Trigger.Months.August
                         End If
 
                         If chkMonthlySep.Checked Then
-                            MonthsFlags += 256
+                            MonthsFlags += Trigger.Months.September
                         End If
 
                         If chkMonthlyOct.Checked Then
-                            MonthsFlags += 512
+                            MonthsFlags += Trigger.Months.October
                         End If
 
                         If chkMonthlyNov.Checked Then
-                            MonthsFlags += 1024
+                            MonthsFlags += Trigger.Months.November
                         End If
 
                         If chkMonthlyDec.Checked Then
-                            MonthsFlags += 2048
+                            MonthsFlags += Trigger.Months.December
                         End If
 
                         Select Case cbMonthlyWeekdayIncrement.Text
@@ -204,19 +204,19 @@ Public Class ScheduleForm
                             Case "Sunday"
                                 ' The weekday bits must match the weekly case above, with Sunday
                                 ' as 1 and Saturday as 64.
-                                DayOfTheWeekFlags = 1
+                                DayOfTheWeekFlags = Trigger.Days.Sunday
                             Case "Monday"
-                                DayOfTheWeekFlags = 2
+                                DayOfTheWeekFlags = Trigger.Days.Monday
                             Case "Tuesday"
-                                DayOfTheWeekFlags = 4
+                                DayOfTheWeekFlags = Trigger.Days.Tuesday
                             Case "Wednesday"
-                                DayOfTheWeekFlags = 8
+                                DayOfTheWeekFlags = Trigger.Days.Wednesday
                             Case "Thursday"
-                                DayOfTheWeekFlags = 16
+                                DayOfTheWeekFlags = Trigger.Days.Thursday
                             Case "Friday"
-                                DayOfTheWeekFlags = 32
+                                DayOfTheWeekFlags = Trigger.Days.Friday
                             Case "Saturday"
-                                DayOfTheWeekFlags = 64
+                                DayOfTheWeekFlags = Trigger.Days.Saturday
                         End Select
 
                         'create the actual trigger
