@@ -907,13 +907,13 @@ Public Class MainForm
     End Sub
 
     Private Sub helpContents()
-        Dim helpDec As Process = New Process()
+        Dim helpDoc As Process = New Process()
         Dim userGuide As ProcessStartInfo
         ' Opens the PDF with whatever program the shell associates with that file type; on .NET
         ' Framework, ProcessStartInfo uses shell execute by default.
         userGuide = New ProcessStartInfo(Application.StartupPath + "\User Guide.pdf")
-        helpDec.StartInfo = userGuide
-        helpDec.Start()
+        helpDoc.StartInfo = userGuide
+        helpDoc.Start()
     End Sub
 
     Private Sub helpAbout()

@@ -83,7 +83,7 @@ Partial Public Class ParameterDiscreteMultipleForm
         WizardForm.Show()
     End Sub
 
-    Private Sub ParameterDiscreteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ParameterDiscreteMultipleForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is an exact string match on the license text. Under the free license the whole
         ' placeholder menu is disabled.
         If licenseFunctions.getLicensedVersion() = "Selroro (Free Version)" Then
@@ -96,7 +96,7 @@ Partial Public Class ParameterDiscreteMultipleForm
             VisualManufacturingToolStripMenuItem.Enabled = False
         End If
 
-        TempParameterList = CType(WizardForm.getParameterList(), parameterList())
+        TempParameterList = WizardForm.getParameterList()
 
         ' The group box caption is the lookup key, so it must hold the parameter's name before
         ' Load runs.
@@ -105,9 +105,9 @@ Partial Public Class ParameterDiscreteMultipleForm
         Dim i As Integer = 0
         ' Value is split on commas and each non-empty piece becomes one list entry. For example,
         ' "A,,B" gives entries A and B, and an empty Value gives an empty list.
-        For i = 0 To CType(TempParameterList(iRecordNumber).Value, String).Split(CType(",", Char())).GetUpperBound(0)
-            If (TempParameterList(iRecordNumber).Value).Split(CType(",", Char()))(i) <> "" Then
-                lstParameters.Items.Add((TempParameterList(iRecordNumber).Value).Split(CType(",", Char()))(i))
+        For i = 0 To TempParameterList(iRecordNumber).Value.Split(",").GetUpperBound(0)
+            If TempParameterList(iRecordNumber).Value.Split(",")(i) <> "" Then
+                lstParameters.Items.Add(TempParameterList(iRecordNumber).Value.Split(",")(i))
             End If
         Next i
     End Sub
@@ -121,7 +121,7 @@ Partial Public Class ParameterDiscreteMultipleForm
             ' The first item is taken alone so the joined string has no leading comma. For
             ' example, items A, B and C give "A,B,C", and an empty list gives "".
             If (i = 0) Then sTempBuild = lstParameters.Items(i)
-            If (i > 0) Then sTempBuild = CType((sTempBuild + ",") + lstParameters.Items(i), String)
+            If (i > 0) Then sTempBuild = sTempBuild & "," & lstParameters.Items(i)
         Next i
 
         ' An entry that contains a comma is stored unchanged here, but the next load splits it
@@ -130,7 +130,7 @@ Partial Public Class ParameterDiscreteMultipleForm
 
         ' The list is written back before rebuildParameterList runs, so the wizard rebuilds from
         ' the edited values.
-        WizardForm.putParameterList(CType(TempParameterList, parameterList()))
+        WizardForm.putParameterList(TempParameterList)
         Me.Dispose()
         WizardForm.rebuildParameterList()
         WizardForm.Show()

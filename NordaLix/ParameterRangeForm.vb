@@ -83,7 +83,7 @@ Partial Public Class ParameterRangeForm
         WizardForm.Show()
     End Sub
 
-    Private Sub ParameterDiscreteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ParameterRangeForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' This is an exact string match. Only this version string turns off the whole insert menu.
         If getLicensedVersion() = "Selroro (Free Version)" Then

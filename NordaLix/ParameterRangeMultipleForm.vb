@@ -157,7 +157,7 @@ Partial Public Class ParameterRangeMultipleForm
         WizardForm.Show()
     End Sub
 
-    Private Sub ParameterDiscreteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ParameterRangeMultipleForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The licence is matched by exact string. The free version loses the whole insert menu.
         If getLicensedVersion = "Selroro (Free Version)" Then

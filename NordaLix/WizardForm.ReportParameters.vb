@@ -3,8 +3,7 @@ Imports Selroro.Common
 Imports System.IO
 Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared
-Imports Selroro.Common.Cryptographics
-Imports EDanMo.TaskScheduler
+Imports Edanmo.TaskScheduler
 Imports System.ComponentModel
 
 Partial Public Class WizardForm
