@@ -5,7 +5,7 @@ Imports System.Security.Cryptography
 
 Public Class MainForm
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If licenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
             MsgBox("Encrypting report files requires Selroro Pro or greater. Please check your registration and try again.", MsgBoxStyle.Exclamation)
             Me.Close()

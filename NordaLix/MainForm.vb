@@ -324,7 +324,6 @@ Public Class MainForm
     Private Sub setFormTitle()
 
         Dim fileStatus As String = ""
-        Dim title As String
         Dim filePath As String
 
         ' Example: an unsaved new solution shows "NordaLix - [Untitled]*".
@@ -338,8 +337,7 @@ Public Class MainForm
             fileStatus = "*"
         End If
 
-        title = "NordaLix - " + filePath + fileStatus
-        Me.Text = title
+        Me.Text = "NordaLix - " + filePath + fileStatus
     End Sub
 
     ''' <summary>
@@ -399,7 +397,7 @@ Public Class MainForm
     Private Sub openFile()
 
         Dim openFileDialog As OpenFileDialog
-        Dim fileChosen As Integer
+        Dim row As Integer
 
         If Not CheckUnsavedChanges() Then Exit Sub
 
@@ -421,14 +419,14 @@ Public Class MainForm
             ' The free version refuses any solution that has an Encrypted Report action. Empty
             ' slots are skipped.
             If licenseFunctions.getLicensedVersion = "Selroro (Free Version)" Then
-                For fileChosen = 0 To ActiveActionList.GetUpperBound(0)
-                    If Not ActiveActionList(fileChosen) Is Nothing Then
-                        If ActiveActionList(fileChosen).FileType = "Encrypted Report" Then
+                For row = 0 To ActiveActionList.GetUpperBound(0)
+                    If Not ActiveActionList(row) Is Nothing Then
+                        If ActiveActionList(row).FileType = "Encrypted Report" Then
                             MsgBox("This solution file contains Encrypted Reports which are only supported by Selroro Pro or greater. Please check your registration and try again.", MsgBoxStyle.Exclamation)
                             Exit Sub
                         End If
                     End If
-                Next fileChosen
+                Next row
             End If
 
             rebuildList()
@@ -632,11 +630,11 @@ Public Class MainForm
             End If
 
             If ParameterList1 Is Nothing Then
-                ParameterList1 = CType(getParameterList(), parameterList())
+                ParameterList1 = getParameterList()
             End If
 
             If MultiDBAuthList Is Nothing Then
-                MultiDBAuthList = CType(getMultiDBAuthList(), MultiDbAuthentication())
+                MultiDBAuthList = getMultiDBAuthList()
             End If
 
             ' Each row's new action ID goes into a side map and is written back only after every
@@ -931,7 +929,7 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub NewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuItemFileNew.Click
+    Private Sub menuItemFileNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuItemFileNew.Click
         newFile()
     End Sub
 
@@ -976,11 +974,11 @@ Public Class MainForm
         Me.Close()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuItemEditAddAction.Click
+    Private Sub menuItemEditAddAction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuItemEditAddAction.Click
         addAction()
     End Sub
 
-    Private Sub bttnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnAddAction.Click
+    Private Sub bttnAddAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnAddAction.Click
         addAction()
     End Sub
 
@@ -988,7 +986,7 @@ Public Class MainForm
         editAction()
     End Sub
 
-    Private Sub bttnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnEditAction.Click
+    Private Sub bttnEditAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnEditAction.Click
         editAction()
     End Sub
 

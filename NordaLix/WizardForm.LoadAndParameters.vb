@@ -3,6 +3,7 @@ Imports System.ComponentModel
 Imports System.Security.Cryptography
 Imports System.Drawing.Printing
 Imports Microsoft.Win32
+Imports CrystalDecisions.Shared
 
 Partial Public Class WizardForm
     Inherits System.Windows.Forms.Form
@@ -52,7 +53,7 @@ Partial Public Class WizardForm
         Select Case TempParameterList(getIndexFromName(lstAvailParameters.Text)).ParameterType
 
 
-            Case 0
+            Case DiscreteOrRangeKind.DiscreteValue
 
                 If TempParameterList(getIndexFromName(lstAvailParameters.Text)).ParameterMultiple = False Then
                     ParameterDiscreteForm.GroupBox1.Text = lstAvailParameters.Text
@@ -94,7 +95,7 @@ Partial Public Class WizardForm
             Select Case TempParameterList(getIndexFromName(lstSelectedParameters.Text)).ParameterType
 
 
-                Case 0
+                Case DiscreteOrRangeKind.DiscreteValue
 
                     If TempParameterList(getIndexFromName(lstSelectedParameters.Text)).ParameterMultiple = False Then
                         ParameterDiscreteForm.GroupBox1.Text = lstSelectedParameters.Text

@@ -128,12 +128,12 @@ Partial Public Class WizardForm
     Public Function getParameterPromptText(ByVal parameterName) As Object
         Dim i As Integer
         Dim crpt As ReportDocument = New ReportDocument
-        Dim colPromptText As String = ""
+        Dim promptText As String = ""
         crpt.Load(txtFileName.Text)
         For i = 0 To crpt.ParameterFields.Count - 1
-            If crpt.ParameterFields(i).Name = parameterName Then colPromptText = crpt.ParameterFields(i).PromptText
+            If crpt.ParameterFields(i).Name = parameterName Then promptText = crpt.ParameterFields(i).PromptText
         Next
-        Return colPromptText
+        Return promptText
     End Function
 
     Public Function getParameterList() As Array
@@ -228,11 +228,9 @@ Partial Public Class WizardForm
     End Function
 
     Public Function fillInSavePath()
-        Dim strFormatString As String
-        strFormatString = cmbSaveFormat.Text
         ' The case labels must match the combo box text exactly. Any other text yields the ".ext"
         ' placeholder extension.
-        Select Case strFormatString
+        Select Case cmbSaveFormat.Text
             Case "Adobe Acrobat (PDF)"
                 ' Only the bare file name is produced, with no folder. For example,
                 ' C:\Reports\Sales.rpt exported as PDF becomes Sales.pdf.
@@ -267,11 +265,9 @@ Partial Public Class WizardForm
     End Function
 
     Public Function fillInEmailAttachmentPath()
-        Dim strFormatString As String
-        strFormatString = cmbEmailFormat.Text
         ' This uses the same format-to-extension mapping as the save tab, driven by the e-mail
         ' format list.
-        Select Case strFormatString
+        Select Case cmbEmailFormat.Text
             Case "Adobe Acrobat (PDF)"
                 txtEmailFileName.Text = FileNameWithoutExtension(txtFileName.Text) & ".pdf"
             Case "Crystal Reports (RPT)"

@@ -386,7 +386,7 @@ Partial Public Class WizardForm
         buildSaveAttachmentFormatList()
     End Sub
 
-    Private Sub opEncryptedReport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opFileNameEncrypted.CheckedChanged
+    Private Sub opFileNameEncrypted_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opFileNameEncrypted.CheckedChanged
         openFileDialog1.Filter = "Encrypted Crystal Reports|*.ert"
         bttnNext.Text = "Next"
         buildEmailAttachmentFormatList()

@@ -723,12 +723,12 @@ Public Class ViewerForm
                 Return Nothing
         End Select
     End Function
-    Private Sub tsBtnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsClose.Click
+    Private Sub tsClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsClose.Click
 
         Me.Close()
 
     End Sub
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsHelpAbout.Click
+    Private Sub tsHelpAbout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsHelpAbout.Click
 
         'about form here
         AboutBox.ShowDialog()

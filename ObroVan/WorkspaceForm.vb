@@ -6,7 +6,7 @@ Public Class WorkspaceForm
     Dim ActiveActionList() As actionList = New actionList(0) {}
     Dim ActiveParameterList() As parameterList = New parameterList(0) {}
     Dim ActiveSettingsList() As settingsList = New settingsList(0) {}
-    Dim ActiveMultiDBList() As MultiDbAuthentication = New MultiDbAuthentication(0) {}
+    Dim ActiveMultiDBAuthList() As MultiDbAuthentication = New MultiDbAuthentication(0) {}
     Dim listviewitem As ListViewItem
     Dim currentFilePath As String
 #End Region
@@ -19,27 +19,21 @@ Public Class WorkspaceForm
         ActiveActionList = actList
         ActiveParameterList = parmList
         ActiveSettingsList = setList
-        ActiveMultiDBList = authList
+        ActiveMultiDBAuthList = authList
     End Sub
 #End Region
 
 #Region "Form Level Functions"
     Function getSelectedItemCount() As Integer
-        Dim selectedCount As Integer
-        selectedCount = listView1.SelectedItems.Count
-        Return selectedCount
+        Return listView1.SelectedItems.Count
     End Function
 
     Function getTotalItemCount() As Integer
-        Dim totalItemCount As Integer
-        totalItemCount = listView1.Items.Count
-        Return totalItemCount
+        Return listView1.Items.Count
     End Function
 
     Function getSelectedItems() As Object
-        Dim selectedItems As Object
-        selectedItems = listView1.SelectedItems()
-        Return selectedItems
+        Return listView1.SelectedItems()
     End Function
 
     Sub rebuildList()
@@ -147,7 +141,7 @@ Public Class WorkspaceForm
             For Each selectedItem In listView1.SelectedItems
                 itemIndex = selectedItem.Tag
                 If ActiveActionList(itemIndex).FileType = "Crystal Report" Then
-                    Dim viewSelectedRecordWindow As New ViewerForm(itemIndex, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBList)
+                    Dim viewSelectedRecordWindow As New ViewerForm(itemIndex, ActiveActionList, ActiveParameterList, ActiveSettingsList, ActiveMultiDBAuthList)
                     viewSelectedRecordWindow.ShowDialog()
                 Else
                     Dim myProcess As New Process

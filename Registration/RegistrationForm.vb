@@ -15,17 +15,17 @@ Public Class RegistrationForm
         ' for the free edition until a stored edition replaces it.
         cmbVersion.SelectedIndex = 0
 
-        Dim regKey, regCompany, regSN As String
+        Dim regVersion, regCompany, regSN As String
 
-        regKey = systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "LogicityVersion")
+        regVersion = systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "LogicityVersion")
         regCompany = systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "CompanyName")
         regSN = systemFunctions.RegValue("SOFTWARE\GarroZa\Logicity\", "SerialNumber")
 
         ' An empty stored edition means nothing has been registered yet.
-        If regKey <> "" Then
+        If regVersion <> "" Then
             ' The edition is set before the name and serial so that their TextChanged handlers
             ' validate against the stored edition.
-            cmbVersion.Text = regKey
+            cmbVersion.Text = regVersion
             txtCompanyName.Text = regCompany
             txtSerialNumber.Text = regSN
         Else
