@@ -205,7 +205,7 @@ Partial Public Class WizardForm
         ' is chosen.
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtDisplayName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtDisplayName.SelectionStart
         End If
 
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtFileName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtFileName.SelectionStart
         End If
 
     End Sub
@@ -223,7 +223,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtUserName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtUserName.SelectionStart
         End If
 
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtPassword
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtPassword.SelectionStart
         End If
 
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtDatabaseName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtDatabaseName.SelectionStart
         End If
 
     End Sub
@@ -250,7 +250,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtDatabaseServer
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtDatabaseServer.SelectionStart
         End If
 
     End Sub
@@ -259,7 +259,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailSMTPServer
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailSMTPServer.SelectionStart
         End If
 
     End Sub
@@ -268,7 +268,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailSMTPPort
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailSMTPPort.SelectionStart
         End If
 
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailSMTPUserName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailSMTPUserName.SelectionStart
         End If
 
     End Sub
@@ -286,7 +286,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailSMTPPassword
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailSMTPPassword.SelectionStart
         End If
 
     End Sub
@@ -295,7 +295,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailFromAddress
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailFromAddress.SelectionStart
         End If
 
     End Sub
@@ -304,7 +304,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailRecipients
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailRecipients.SelectionStart
         End If
 
     End Sub
@@ -313,7 +313,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailSubject
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailSubject.SelectionStart
         End If
 
     End Sub
@@ -322,7 +322,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailFileName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailFileName.SelectionStart
         End If
 
     End Sub
@@ -331,7 +331,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtEmailMessageBody
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtEmailMessageBody.SelectionStart
         End If
 
     End Sub
@@ -340,7 +340,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtSaveDirectory
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtSaveDirectory.SelectionStart
         End If
 
     End Sub
@@ -349,7 +349,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtSaveFileName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtSaveFileName.SelectionStart
         End If
 
     End Sub
@@ -358,7 +358,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtLoggingDirectory
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtLoggingDirectory.SelectionStart
         End If
 
     End Sub
@@ -367,7 +367,7 @@ Partial Public Class WizardForm
 
         If e.Button = MouseButtons.Right Then
             ContextTarget = txtLogFileName
-            ContextPosition = CType(ContextTarget, TextBox).SelectionStart
+            ContextPosition = txtLogFileName.SelectionStart
         End If
 
     End Sub

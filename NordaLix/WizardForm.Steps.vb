@@ -64,7 +64,6 @@ Partial Public Class WizardForm
                     bttnNext.Text = "Finish"
                 End If
             Case 1
-                Dim oList As actionList
                 If txtFileName.Text <> "" Then
 
                     ' Setting chkMultiDBAuth.Checked raises its CheckedChanged event when the
@@ -85,8 +84,7 @@ Partial Public Class WizardForm
                     ElseIf opFileNameCustom.Checked Then
                         ' A custom job carries no database login and no parameters. Only the
                         ' action list is handed back to MainForm for it.
-                        oList = TempActionList(iRecordNumber)
-                        With oList
+                        With TempActionList(iRecordNumber)
                             .ID = TempActionList(iRecordNumber).ID
                             .Action = ""
                             .DatabaseLogin = False
@@ -164,33 +162,33 @@ Partial Public Class WizardForm
                 bttnNext.Text = "Finish"
             Case 5
                 Dim iPort As Integer
-                Dim sPass As String
-                Dim iLevel As Integer
+                Dim sPdfPassword As String
+                Dim iZoomLevel As Integer
 
                 ' Zoom text is stored as a number. Page Width is 1 and Whole Page is 2, and
                 ' percentages keep their value, so "150%" becomes 150. Text not listed here leaves
-                ' iLevel at 0.
+                ' iZoomLevel at 0.
                 Select Case cmbViewerDefaultZoomLevel.Text
                     Case "Page Width"
-                        iLevel = 1
+                        iZoomLevel = 1
                     Case "Whole Page"
-                        iLevel = 2
+                        iZoomLevel = 2
                     Case "400%"
-                        iLevel = 400
+                        iZoomLevel = 400
                     Case "300%"
-                        iLevel = 300
+                        iZoomLevel = 300
                     Case "200%"
-                        iLevel = 200
+                        iZoomLevel = 200
                     Case "150%"
-                        iLevel = 150
+                        iZoomLevel = 150
                     Case "100%"
-                        iLevel = 100
+                        iZoomLevel = 100
                     Case "75%"
-                        iLevel = 75
+                        iZoomLevel = 75
                     Case "50%"
-                        iLevel = 50
+                        iZoomLevel = 50
                     Case "25%"
-                        iLevel = 25
+                        iZoomLevel = 25
                 End Select
 
                 ' An empty refresh box is turned into 0 so that Convert.ToInt32 below is given a
@@ -200,7 +198,7 @@ Partial Public Class WizardForm
                 'Setting Viewer Options List
                 With TempViewerOptionList(0)
                     .CloseButton = opViewerCloseButton.Checked
-                    .DefaultZoomLevel = iLevel
+                    .DefaultZoomLevel = iZoomLevel
                     .DrillDown = opViewerDrillDown.Checked
                     .ExportButton = opViewerExportButton.Checked
                     .GroupTree = opViewerGroupTree.Checked
@@ -227,14 +225,14 @@ Partial Public Class WizardForm
                     iPort = 25
                 End If
 
-                sPass = ""
+                sPdfPassword = ""
 
                 ' The PDF password is kept only while encryption is ticked, and the confirm box is
                 ' the value stored. Unticking clears any earlier password from the options.
                 If cbPDFEncrypt.Checked = True Then
-                    sPass = txtPDFConfirmPassword.Text
+                    sPdfPassword = txtPDFConfirmPassword.Text
                 Else
-                    sPass = ""
+                    sPdfPassword = ""
                 End If
 
                 With TempEmailOptionList(0)
@@ -249,7 +247,7 @@ Partial Public Class WizardForm
                     .SMTPPassword = txtEmailSMTPPassword.Text
                     .FromAddress = txtEmailFromAddress.Text
                     .AttachmentFileName = txtEmailFileName.Text
-                    .pdfPassword = sPass
+                    .pdfPassword = sPdfPassword
                     .RequestReadReceipt = cbReadReceipt.Checked
                     .EmailSupressIfNoRecords = opEmailSuppressIfNoRecords.Checked
                     .UseSSL = opEmailUseSSL.Checked
@@ -269,19 +267,19 @@ Partial Public Class WizardForm
                 systemFunctions.WriteToRegistry(RegistryHive.CurrentUser, "SOFTWARE\GarroZa\Logicity\", "DefaultSMTPUser", txtEmailSMTPUserName.Text)
                 systemFunctions.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\GarroZa\Logicity\", "DefaultSMTPUser", txtEmailSMTPUserName.Text)
 
-                ' sPass is reused here. The save password follows the same rule as the email one,
+                ' sPdfPassword is reused here. The save password follows the same rule as the email one,
                 ' with its own checkbox and confirm box.
                 If cbSaveEncryptPDF.Checked = True Then
-                    sPass = txtSaveConfirmPassword.Text
+                    sPdfPassword = txtSaveConfirmPassword.Text
                 Else
-                    sPass = ""
+                    sPdfPassword = ""
                 End If
 
                 With TempSaveOptionList(0)
                     .DestinationDirectory = txtSaveDirectory.Text
                     .FileFormat = cmbSaveFormat.Text
                     .FileName = txtSaveFileName.Text
-                    .pdfPassword = sPass
+                    .pdfPassword = sPdfPassword
                     .SaveSupressIfNoRecords = opSaveSuppressIfNoRecords.Checked
                 End With
 
@@ -403,7 +401,7 @@ Partial Public Class WizardForm
     ''' empty string, and tab 3 stays locked with no worker started.
     ''' </summary>
     Private Sub openFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles openFileDialog1.FileOk
-        Dim sTemp As String
+        Dim sDecryptedFile As String
 
         txtFileName.Text = openFileDialog1.FileName
 
@@ -413,12 +411,12 @@ Partial Public Class WizardForm
             clearCurrentParameters()
             tcWizard.TabPages(3).Enabled = False
             If opFileNameEncrypted.Checked = True Then
-                sTemp = Crypt.DecryptFile(txtFileName.Text)
-                If sTemp = "" Then
+                sDecryptedFile = Crypt.DecryptFile(txtFileName.Text)
+                If sDecryptedFile = "" Then
                     MsgBox("Unable to decrypt the Crystal Report file. Please verify your registration and try again.", MsgBoxStyle.Exclamation)
                     Exit Sub
                 Else
-                    threadGetParameters.RunWorkerAsync(sTemp)
+                    threadGetParameters.RunWorkerAsync(sDecryptedFile)
                 End If
             Else
                 ' RunWorkerAsync throws InvalidOperationException if the worker is still busy from
@@ -454,7 +452,7 @@ Partial Public Class WizardForm
     ''' enables it again. Unticking the box clears the grid.
     ''' </summary>
     Private Sub chkMultiDBAuth_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMultiDBAuth.CheckedChanged
-        Dim sTemp As String
+        Dim sDecryptedFile As String
 
         ' When getLicensedVersion returns the free-version string, the box is forced back to
         ' unchecked. That raises this handler once more, and it ends in the same branch.
@@ -462,12 +460,12 @@ Partial Public Class WizardForm
             If chkMultiDBAuth.Checked = True Then
                 tcWizard.TabPages(2).Enabled = False
                 If opFileNameEncrypted.Checked = True Then
-                    sTemp = Crypt.DecryptFile(txtFileName.Text)
-                    If sTemp = "" Then
+                    sDecryptedFile = Crypt.DecryptFile(txtFileName.Text)
+                    If sDecryptedFile = "" Then
                         MsgBox("Unable to decrypt the Crystal Report file. Please verify your registration and try again.", MsgBoxStyle.Exclamation)
                         Exit Sub
                     Else
-                        threadGetMultiDBAuth.RunWorkerAsync(sTemp)
+                        threadGetMultiDBAuth.RunWorkerAsync(sDecryptedFile)
                     End If
                 Else
                     threadGetMultiDBAuth.RunWorkerAsync(txtFileName.Text)
@@ -490,17 +488,17 @@ Partial Public Class WizardForm
     ''' locking of tab 3 and the same decryption-failure exit apply.
     ''' </summary>
     Private Sub opParameterSpecified_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opParameterSpecified.CheckedChanged
-        Dim sTemp As String
+        Dim sDecryptedFile As String
 
         If opParameterSpecified.Checked = True Then
             tcWizard.TabPages(3).Enabled = False
             If opFileNameEncrypted.Checked = True Then
-                sTemp = Crypt.DecryptFile(txtFileName.Text)
-                If sTemp = "" Then
+                sDecryptedFile = Crypt.DecryptFile(txtFileName.Text)
+                If sDecryptedFile = "" Then
                     MsgBox("Unable to decrypt the Crystal Report file. Please verify your registration and try again.", MsgBoxStyle.Exclamation)
                     Exit Sub
                 Else
-                    threadGetParameters.RunWorkerAsync(sTemp)
+                    threadGetParameters.RunWorkerAsync(sDecryptedFile)
                 End If
             Else
                 threadGetParameters.RunWorkerAsync(txtFileName.Text)
@@ -738,27 +736,27 @@ Partial Public Class WizardForm
     ''' only the action 5 entry remains.
     ''' </summary>
     Private Sub opParameterPromptUser_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles opParameterPromptUser.Click
-        Dim lastLeg() As parameterList
+        Dim otherParameters() As parameterList
         Dim j As Integer
         Dim i As Integer
 
         If opParameterPromptUser.Checked Then
             ' An empty result stays a one-slot array holding Nothing. That matches the
             ' TempParameterList(0) IsNot Nothing test used for an empty list.
-            ReDim lastLeg(0)
+            ReDim otherParameters(0)
             j = 0
 
             If TempParameterList(0) IsNot Nothing Then
                 For i = 0 To TempParameterList.GetUpperBound(0)
                     If TempParameterList(i).actionID <> TempActionList(iRecordNumber).ID Then
-                        ReDim Preserve lastLeg(j)
-                        lastLeg(j) = TempParameterList(i)
+                        ReDim Preserve otherParameters(j)
+                        otherParameters(j) = TempParameterList(i)
                         j = j + 1
                     End If
                 Next
             End If
 
-            putParameterList(lastLeg)
+            putParameterList(otherParameters)
 
             rebuildParameterList()
         End If
