@@ -114,19 +114,19 @@ Partial Public Class ParameterDiscreteMultipleForm
 
     Private Sub bttnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnOK.Click
         Dim i As Integer
-        Dim sTempBuild As String
-        sTempBuild = ""
+        Dim sJoinedValues As String
+        sJoinedValues = ""
 
         For i = 0 To lstParameters.Items.Count - 1
             ' The first item is taken alone so the joined string has no leading comma. For
             ' example, items A, B and C give "A,B,C", and an empty list gives "".
-            If (i = 0) Then sTempBuild = lstParameters.Items(i)
-            If (i > 0) Then sTempBuild = sTempBuild & "," & lstParameters.Items(i)
+            If (i = 0) Then sJoinedValues = lstParameters.Items(i)
+            If (i > 0) Then sJoinedValues = sJoinedValues & "," & lstParameters.Items(i)
         Next i
 
         ' An entry that contains a comma is stored unchanged here, but the next load splits it
         ' into separate entries.
-        TempParameterList(iRecordNumber).Value = sTempBuild
+        TempParameterList(iRecordNumber).Value = sJoinedValues
 
         ' The list is written back before rebuildParameterList runs, so the wizard rebuilds from
         ' the edited values.

@@ -177,9 +177,9 @@ Partial Public Class ParameterRangeMultipleForm
         iRecordNumber = WizardForm.getIndexFromName(GroupBox1.Text)
         ' The stored value is comma-separated. Empty pieces are skipped, so an empty value or
         ' doubled commas add no blank rows.
-        For substring As Integer = 0 To TempParameterList(iRecordNumber).Value.Split(",").GetUpperBound(0)
-            If TempParameterList(iRecordNumber).Value.Split(",")(substring) <> "" Then
-                lstParameters.Items.Add(TempParameterList(iRecordNumber).Value.Split(",")(substring))
+        For i As Integer = 0 To TempParameterList(iRecordNumber).Value.Split(",").GetUpperBound(0)
+            If TempParameterList(iRecordNumber).Value.Split(",")(i) <> "" Then
+                lstParameters.Items.Add(TempParameterList(iRecordNumber).Value.Split(",")(i))
             End If
         Next
     End Sub
@@ -188,18 +188,18 @@ Partial Public Class ParameterRangeMultipleForm
 
         ' The items are joined back with commas, so a comma typed into a start or end value turns
         ' into two entries on the next load. With zero items, an empty string is stored.
-        Dim sTempParameterList As String = ""
+        Dim sJoinedValues As String = ""
         For iLoop As Integer = 0 To lstParameters.Items.Count - 1
             If iLoop = 0 Then
-                sTempParameterList = lstParameters.Items(iLoop)
+                sJoinedValues = lstParameters.Items(iLoop)
             Else
-                sTempParameterList = sTempParameterList + "," + lstParameters.Items(iLoop)
+                sJoinedValues = sJoinedValues + "," + lstParameters.Items(iLoop)
             End If
         Next
 
         ' Writing into TempParameterList and handing it back must happen before
         ' rebuildParameterList, or the rebuilt list shows the old value.
-        TempParameterList(iRecordNumber).Value = sTempParameterList
+        TempParameterList(iRecordNumber).Value = sJoinedValues
 
         WizardForm.putParameterList(TempParameterList)
 
@@ -278,7 +278,7 @@ Partial Public Class ParameterRangeMultipleForm
 
         ' ContextPosition is taken when the menu opens, so it lies within the text. For example,
         ' "AB" at position 1 with "%ID%" gives "A%ID%B" and the caret at 5.
-        ContextTarget.Text = ((ContextTarget.Text.Substring(0, ContextPosition)) + variableName) + ContextTarget.Text.Substring(ContextPosition)
+        ContextTarget.Text = ContextTarget.Text.Substring(0, ContextPosition) + variableName + ContextTarget.Text.Substring(ContextPosition)
         ' The caret goes after the inserted token so that several tokens can be chained in a row.
         ContextTarget.SelectionStart = ContextPosition + variableName.Length
 
