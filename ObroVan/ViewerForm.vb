@@ -619,14 +619,12 @@ Public Class ViewerForm
                 objCrExportOptions.ExportFormatType = ExportFormatType.HTML40
 
                 'custom code for exporting as HTML (must write an HTML file
-                Dim fileNameMod As String
 
 
                 ' The HTML exporter takes its output location from HTMLBaseFolderName and
                 ' HTMLFileName.
                 objHtmlFmtOptns.HTMLBaseFolderName = tempPath
-                fileNameMod = fileName & ".htm"
-                objHtmlFmtOptns.HTMLFileName = fileNameMod
+                objHtmlFmtOptns.HTMLFileName = fileName & ".htm"
 
                 objDiskOpts.DiskFileName = tempPath & fileName & "\" & fileName & ".htm"
 
@@ -782,7 +780,6 @@ Public Class ViewerForm
             Me.CrystalReportViewer1.ShowNthPage(pageNumber)
 
             Dim ReportPrintDialog As New PrintDialog
-            Dim Action As DialogResult
 
             'enable choosing specific pages to print
             ReportPrintDialog.AllowSomePages = True
@@ -794,8 +791,7 @@ Public Class ViewerForm
             ReportPrintDialog.PrinterSettings.FromPage = 1
             ReportPrintDialog.PrinterSettings.ToPage = pageCount
 
-            Action = ReportPrintDialog.ShowDialog
-            If Action = DialogResult.OK Then
+            If ReportPrintDialog.ShowDialog = DialogResult.OK Then
 
                 Dim objPageSetting As New System.Drawing.Printing.PageSettings
                 ' Passing False keeps the report's own page layout, so objPageSetting does not
