@@ -24,7 +24,7 @@ Public Class ViewerForm
     Dim ActiveActionList(0) As actionList
     Dim ActiveParameterList(0) As parameterList
     Dim ActiveSettingsList(0) As settingsList
-    Dim ActiveMultiDbAuthList(0) As MultiDbAuthentication
+    Dim ActiveMultiDBAuthList(0) As MultiDbAuthentication
     Dim showGroupTree As Boolean
     Dim defaultZoomLevel As Integer
     Dim crReport As New ReportDocument
@@ -48,7 +48,7 @@ Public Class ViewerForm
         ActiveActionList = actList
         ActiveParameterList = parmList
         ActiveSettingsList = setList
-        ActiveMultiDbAuthList = authList
+        ActiveMultiDBAuthList = authList
 
     End Sub
     Private Sub ViewerForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
@@ -197,7 +197,7 @@ Public Class ViewerForm
 
         ' Replaces crReport with a new document. The viewer only sees it once RunWorkerCompleted
         ' assigns ReportSource.
-        crReport = getCrystalReport(ActiveActionList, ActiveParameterList, ActiveMultiDbAuthList, iRecordNumber)
+        crReport = getCrystalReport(ActiveActionList, ActiveParameterList, ActiveMultiDBAuthList, iRecordNumber)
 
 
         Return True
